@@ -1,0 +1,42 @@
+Public Class AdbState
+    Function Check(ByVal id As String) As String
+        Dim state As String
+        Dim temp As String()
+        state = "error statecheck"
+        ' The serial is pasted into a cmd.exe line, so ids with shell metacharacters or line
+        ' breaks are refused.
+        If id IsNot Nothing AndAlso id.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, """"c, "%"c, "("c, ")"c, ChrW(13), ChrW(10)}) >= 0 Then
+            Check = "error"
+            Exit Function
+        End If
+        ' Waiting for cmd to exit means adbcheck is fully written before it is read.
+        Shell("cmd.exe /cadb -s " & id & " get-state > adbcheck", AppWinStyle.Hide, True)
+        If Not IO.File.Exists("adbcheck") Then
+            Check = "error"
+            Exit Function
+        End If
+        temp = IO.File.ReadAllLines("adbcheck")
+        Try
+            My.Computer.FileSystem.DeleteFile("adbcheck")
+        Catch
+        End Try
+        ' Each line overwrites state, so the last line decides; with no lines, "error statecheck"
+        ' is returned.
+        For index = 0 To temp.Length - 1
+            If temp(index).Contains("device") Then
+                state = "device"
+            ElseIf temp(index).Contains("recovery") Then
+                state = "recovery"
+            ElseIf temp(index).Contains("offline") Then
+                state = "offline"
+            ElseIf temp(index).Contains("unauthorized") Then
+                state = "unauthorized"
+            ElseIf temp(index).Contains("sideload") Then
+                state = "sideload"
+            Else
+                state = "error statecheck"
+            End If
+        Next
+        Check = state
+    End Function
+End Class

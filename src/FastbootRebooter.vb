@@ -1,0 +1,31 @@
+Public Class FastbootRebooter
+
+    Public Sub ValueAssign(ByVal orid As String)
+        id = orid
+    End Sub
+	
+    Dim id As String = ""
+    Dim choose As String = "no"
+
+    ''' <summary>
+    ''' Yes triggers Main's bootloader reboot button before recording the choice; Chooser returns no
+    ''' unless Yes was clicked.
+    ''' </summary>
+    Private Sub YesButton_Click(sender As Object, e As EventArgs) Handles YesButton.Click
+        Main.RebootBootloader.PerformClick()
+        choose = "yes"
+
+        Me.Close()
+    End Sub
+
+    Private Sub NoButton_Click(sender As Object, e As EventArgs) Handles NoButton.Click
+        choose = "no"
+
+        Me.Close()
+    End Sub
+
+    Public Function Chooser() As String
+        Return choose
+    End Function
+
+End Class
