@@ -30,22 +30,36 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
             Exit Sub
         End If
 
+        Dim device As String = FastbootDevice()
+        If device = "" Then
+            Exit Sub
+        End If
+        ' Wait=True blocks until the console closes after pause. cmd's & runs oem unlock whatever
+        ' the flash step returns.
+        Shell("cmd.exe /ctitle Bootloader Unlocker & @echo off & echo Unlocking Bootloader... & fastboot -s """ & device & """ flash cust-unlock """ & TextBoxTokenPath.Text & """ & fastboot -s """ & device & """ oem unlock & pause", AppWinStyle.NormalFocus, True)
+        Main.Startloop()
+    End Sub
+
+    ''' <summary>
+    ''' Checks the chosen phone and brings it to fastboot; returns its serial, or "" once the message
+    ''' is shown and polling resumed.
+    ''' </summary>
+    Private Function FastbootDevice() As String
         Dim device = Main.ReadDeviceInfo(1)
         If device = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
-            Exit Sub
+            Return ""
         ElseIf device = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
-            Exit Sub
+            Return ""
         ElseIf device = "Error" Then
             MsgBox("Error")
             Main.Startloop()
 
-            Exit Sub
+            Return ""
         End If
-
         Dim type As String = Main.ReadDeviceInfo(2)
 
         ' An offline or unauthorized state is checked again; the new value replaces type and goes
@@ -69,7 +83,7 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
                 Case "no"
                     MsgBox("Seems your device is " & type & " , in this mode you can't unlock the bootloader")
                     Main.Startloop()
-                    Exit Sub
+                    Return ""
 
             End Select
 
@@ -79,7 +93,7 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
         ElseIf type = "offline" Or type = "unauthorized" Or type = "sideload" Then
             MsgBox("Seems your device is " & type & " , in this mode you can't unlock the bootloader")
             Main.Startloop()
-            Exit Sub
+            Return ""
 
 
         Else
@@ -87,11 +101,18 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
                 "Your phone is not in Adb or Fastboot mode"
             )
             Main.Startloop()
+            Return ""
+        End If
+        Return device
+    End Function
+
+    Private Sub CheckUnlockCodeB_Click(sender As Object, e As EventArgs)
+        Main.Closeloop()
+        Dim device As String = FastbootDevice()
+        If device = "" Then
             Exit Sub
         End If
-        ' Wait=True blocks until the console closes after pause. cmd's & runs oem unlock whatever
-        ' the flash step returns.
-        Shell("cmd.exe /ctitle Bootloader Unlocker & @echo off & echo Unlocking Bootloader... & fastboot -s """ & device & """ flash cust-unlock """ & TextBoxTokenPath.Text & """ & fastboot -s """ & device & """ oem unlock & pause", AppWinStyle.NormalFocus, True)
+        Shell("cmd.exe /ctitle Bootloader Unlocker & @echo off & echo Reading Unlock Code... & fastboot -s """ & device & """ oem get_unlock_code & pause", AppWinStyle.NormalFocus, True)
         Main.Startloop()
     End Sub
 
