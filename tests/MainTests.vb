@@ -19,4 +19,25 @@ Public Class MainTests
                    PumpUntil(Function() window.ReadDeviceInfo(1) = "nodevicef")
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub EveryToolButtonOpensItsWindow()
+        Ui.Run(Sub()
+                   Dim window As Main = StartMain("device")
+                   Dim tools As New Dictionary(Of Button, String) From {
+                       {window.DeviceChooserB, "DeviceChooser"}, {window.ApkInstallerB, "ApkInstaller"},
+                       {window.DebloatB, "Debloat"}, {window.ScreenShootsTakerB, "ScreenShootsTaker"},
+                       {window.ScreenRecorderB, "ScreenRecorder"}, {window.RecoveryFlasherB, "RecoveryFlasherGenericChooser"},
+                       {window.ZipFlasherB, "ZipFlasher"}, {window.FastbootRomFlasherB, "FastbootRomFlasherChooser"},
+                       {window.DataEraserB, "DataEraser"}, {window.OnePlus6TB, "OnePlus6TBootLoaderChoice"},
+                       {window.Zenfone6UnlockB, "Zenfone6Unlock"}, {window.DeleteFilesB, "DeleteFiles"},
+                       {window.AdvancedOptionsB, "AdvancedOptions"}}
+                   For Each tool In tools
+                       tool.Key.PerformClick()
+                       Assert.Contains(tool.Value, Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+                   Next
+                   ' The login window is shown at start while no donator is logged in.
+                   Assert.Contains("DonationLogin", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+               End Sub)
+    End Sub
 End Class
