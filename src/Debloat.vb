@@ -91,6 +91,7 @@ Public Class Debloat
             End If
         Next
         Shell(manager2 & " & pause", AppWinStyle.NormalFocus, True)
+        Main.Startloop()
     End Sub
 
     Private Sub AdvancedGuideB_Click(sender As Object, e As EventArgs) Handles AdvancedGuideB.Click

@@ -6,8 +6,8 @@ Public Class MissingPartsTests
         Ui.Run(Sub()
                    Dim window As Main = StartMain("device")
                    window.AdvancedOptionsB.PerformClick()
-                   Global.TOOL_ALL_IN_ONE.My.MyProject.Forms.AdvancedOptions.WideAdb.PerformClick()
-                   Global.TOOL_ALL_IN_ONE.My.MyProject.Forms.WideAdbManager.SetButton.PerformClick()
+                   Forms.AdvancedOptions.WideAdb.PerformClick()
+                   Forms.WideAdbManager.SetButton.PerformClick()
                    Dim saved As String = File.ReadAllText(PhoneFile("environment"))
                    Assert.StartsWith("PATH=", saved)
                    Assert.EndsWith(";" & Application.StartupPath & vbLf, saved)
@@ -19,8 +19,8 @@ Public Class MissingPartsTests
         Ui.Run(Sub()
                    Dim window As Main = StartMain("fastboot")
                    window.OnePlus6TB.PerformClick()
-                   Global.TOOL_ALL_IN_ONE.My.MyProject.Forms.OnePlus6TBootLoaderChoice.BrandedlUnlockB.PerformClick()
-                   Dim unlocker = Global.TOOL_ALL_IN_ONE.My.MyProject.Forms.BrandedOnePlus6TBootLoaderUnlocker
+                   Forms.OnePlus6TBootLoaderChoice.BrandedlUnlockB.PerformClick()
+                   Dim unlocker = Forms.BrandedOnePlus6TBootLoaderUnlocker
                    unlocker.CheckUnlockCodeB.PerformClick()
                    Assert.Contains("fastboot -s " & Serial & " oem get_unlock_code", PhoneLog())
                    ' With no phone chosen the handler refuses, as the unlock does.

@@ -85,6 +85,13 @@ Public Module Ui
         Seen.Clear()
     End Sub
 
+    ''' <summary>The program's default form instances; they belong to the thread that runs the tests.</summary>
+    Friend ReadOnly Property Forms As Global.TOOL_ALL_IN_ONE.My.MyProject.MyForms
+        Get
+            Return Global.TOOL_ALL_IN_ONE.My.MyProject.Forms
+        End Get
+    End Property
+
     Public Sub SetPhone(name As String, value As String)
         File.WriteAllText(Path.Combine(Stub, name), value & vbLf)
     End Sub
@@ -102,7 +109,7 @@ Public Module Ui
     Public Function StartMain(mode As String, Optional choose As Boolean = True) As Main
         SetPhone("mode", mode)
         Global.TOOL_ALL_IN_ONE.My.MySettings.Default.Username = "vuoto"
-        Dim window As Main = Global.TOOL_ALL_IN_ONE.My.MyProject.Forms.Main
+        Dim window As Main = Forms.Main
         window.Show()
         If choose Then window.DeviceList.Items(0).Selected = True
         Return window
@@ -157,4 +164,27 @@ Public Module Ui
         Next
         Return found
     End Function
+End Module
+
+Public Module Files
+    ''' <summary>A new empty folder for a test's own files.</summary>
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "toolallinone-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    Public Function Write(folder As String, name As String, Optional text As String = "data") As String
+        Dim target As String = Path.Combine(folder, name)
+        Directory.CreateDirectory(Path.GetDirectoryName(target))
+        File.WriteAllText(target, text)
+        Return target
+    End Function
+
+    ''' <summary>Drops files on a control, as a drag from the desktop does.</summary>
+    Public Sub Drop(target As Control, ParamArray paths() As String)
+        Dim data As New DataObject(DataFormats.FileDrop, paths)
+        Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+    End Sub
 End Module

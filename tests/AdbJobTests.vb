@@ -1,0 +1,62 @@
+Imports TOOL_ALL_IN_ONE
+
+Public Class AdbJobTests
+    <Fact>
+    Public Sub ApkInstallerInstallsTheCheckedApks()
+        Ui.Run(Sub()
+                   Dim window As Main = StartMain("device")
+                   Dim folder As String = NewFolder()
+                   window.ApkInstallerB.PerformClick()
+                   Dim installer As ApkInstaller = Forms.ApkInstaller
+                   Drop(installer.ApkList, Write(folder, "com.one.apk", "v1"), Write(folder, "notes.txt"), Write(folder, "com.two.apk", "v1"))
+                   Assert.Equal(2, installer.ApkList.Items.Count)
+                   installer.InstallButton.PerformClick()
+                   Assert.Equal({"com.one", "com.two"}, File.ReadAllLines(PhoneFile("packages")))
+                   ' A second plain install fails; with force it reinstalls (-r).
+                   Write(folder, "com.one.apk", "v2")
+                   installer.ApkList.Items(1).Checked = False
+                   installer.InstallButton.PerformClick()
+                   Assert.Equal("v1", File.ReadAllText(PhoneFile("apps/com.one.apk")))
+                   installer.ForceBox.Checked = True
+                   installer.InstallButton.PerformClick()
+                   Assert.Equal("v2", File.ReadAllText(PhoneFile("apps/com.one.apk")))
+                   ' Clean list removes the checked rows.
+                   installer.CleanListB.PerformClick()
+                   Assert.Equal(1, installer.ApkList.Items.Count)
+                   installer.ApkList.Items(0).Checked = False
+                   installer.InstallButton.PerformClick()
+                   Assert.Equal({"No apk selected"}, Said)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DebloatUninstallsTheListedPackagesThePhoneHas()
+        Ui.Run(Sub()
+                   Dim window As Main = StartMain("device")
+                   File.WriteAllLines(PhoneFile("packages"), {"com.keep", "com.bloat.one", "com.bloat.two"})
+                   Dim folder As String = NewFolder()
+                   window.DebloatB.PerformClick()
+                   Dim debloater As Debloat = Forms.Debloat
+                   Drop(debloater.DListT, Write(folder, "list.txt", "toolallinonedebloater" & vbLf & "com.bloat.one" & vbLf & "com.absent" & vbLf & "com.bloat.two"))
+                   debloater.DebloatB.PerformClick()
+                   Assert.Equal({"com.keep"}, File.ReadAllLines(PhoneFile("packages")))
+                   Assert.DoesNotContain("com.absent", PhoneLog())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DebloatRefusesAFileWithoutTheMarkerOrMissing()
+        Ui.Run(Sub()
+                   Dim window As Main = StartMain("device")
+                   Dim folder As String = NewFolder()
+                   window.DebloatB.PerformClick()
+                   Dim debloater As Debloat = Forms.Debloat
+                   debloater.DListT.Text = Write(folder, "list.txt", "com.bloat.one")
+                   debloater.DebloatB.PerformClick()
+                   debloater.DListT.Text = Path.Combine(folder, "missing.txt")
+                   debloater.DebloatB.PerformClick()
+                   Assert.Equal({"Seems that the file is not valid, use another one", "File " & debloater.DListT.Text & " doesn't exist, try again!!!"}, Said)
+                   Assert.DoesNotContain("uninstall", PhoneLog())
+               End Sub)
+    End Sub
+End Class
