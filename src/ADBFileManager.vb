@@ -351,7 +351,7 @@ Public Class ADBFileManager
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -rf '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movedir", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movedir", True, False)
         If Not IO.File.Exists("movedir") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("movedir")

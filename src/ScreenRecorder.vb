@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Every exit from StartB_Click before recording starts calls Main.Startloop to undo the
-''' Main.Closeloop call made on entry.
+''' Every exit from StartB_Click before recording starts, and the end of a recording, calls
+''' Main.Startloop to undo the Main.Closeloop call made on entry.
 ''' </summary>
 Public Class ScreenRecorder
     Dim test As New Process
@@ -100,7 +100,7 @@ Public Class ScreenRecorder
         Timer1.Enabled = False
         TimerLabel.Text = "0"
         StartB.Enabled = True
-
+        Main.Startloop()
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' VB converts the text to a number and back, so "5" becomes "6".

@@ -133,7 +133,10 @@ Public Module Ui
         Loop
     End Sub
 
-    ''' <summary>The next dialogs are answered with these buttons (by text or name), in order; "close" closes it.</summary>
+    ''' <summary>
+    ''' The next dialogs are answered with these buttons (by text or name), in order; "close" closes it.
+    ''' "Name=text" first types text into the dialog's control Name.
+    ''' </summary>
     Public Sub Reply(ParamArray buttons() As String)
         For Each b As String In buttons
             Replies.Enqueue(b)
@@ -147,6 +150,10 @@ Public Module Ui
             Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Said.Add(If(text IsNot Nothing, CStr(text.GetValue(open)), open.Name))
             Dim wanted As String = If(Replies.Count > 0, Replies.Dequeue(), "OK")
+            Do While wanted.Contains("=")
+                open.Controls.Find(wanted.Split("="c)(0), True)(0).Text = wanted.Split("="c)(1)
+                wanted = Replies.Dequeue()
+            Loop
             Dim button As Button = Buttons(open).FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted Or b.Name = wanted)
             If button IsNot Nothing Then
                 button.PerformClick()
@@ -185,6 +192,15 @@ Public Module Files
     Public Sub Drop(target As Control, ParamArray paths() As String)
         Dim data As New DataObject(DataFormats.FileDrop, paths)
         Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+        Raise(target, "OnDragDrop", args)
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's input does, e.g. Raise(view, "OnDoubleClick", EventArgs.Empty).</summary>
+    Public Sub Raise(target As Control, method As String, args As EventArgs)
+        Try
+            GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+        Catch ex As Reflection.TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+        End Try
     End Sub
 End Module
