@@ -144,6 +144,8 @@ Public Module Ui
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
+        ' Mono's common dialogs show the same form again at their next use.
+        Seen.RemoveWhere(Function(f) Not f.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not open.Modal OrElse Seen.Contains(open) OrElse Not open.Visible Then Continue For
             Seen.Add(open)

@@ -1,0 +1,121 @@
+Imports TOOL_ALL_IN_ONE
+
+Public Class FileManagerTests
+    Private Shared Function Item(manager As ADBFileManager, name As String) As ListViewItem
+        Return manager.WindowView.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
+    End Function
+
+    ''' <summary>Chooses one item in the view, or none (the empty space) when name is "".</summary>
+    Private Shared Sub Pick(manager As ADBFileManager, name As String)
+        manager.WindowView.SelectedItems.Clear()
+        If name <> "" Then Item(manager, name).Selected = True
+    End Sub
+
+    Private Shared Function Sdcard(name As String) As String
+        Return PhoneFile("root/sdcard/" & name)
+    End Function
+
+    Private Shared Function OpenManager() As ADBFileManager
+        Dim window As Main = StartMain("device")
+        window.AdvancedOptionsB.PerformClick()
+        Forms.AdvancedOptions.ADBFMB.PerformClick()
+        Return Forms.ADBFileManager
+    End Function
+
+    <Fact>
+    Public Sub BrowsesAndChangesThePhoneFiles()
+        Ui.Run(Sub()
+                   Write(PhoneFile("root/sdcard/Download"), "song.mp3", "tune")
+                   Write(PhoneFile("root/sdcard"), "a.txt", "hello")
+                   Dim manager As ADBFileManager = OpenManager()
+                   Assert.Equal("/sdcard", manager.PathText.Text)
+                   Assert.Equal({"..", "Download", "a.txt"}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   Assert.Equal({0, 0, 1}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex))
+                   Assert.Contains("Size: 5.00 B", Item(manager, "a.txt").ToolTipText)
+                   ' Open a folder, and back with "..".
+                   Pick(manager, "Download")
+                   Raise(manager.WindowView, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal("/sdcard/Download", manager.PathText.Text)
+                   Assert.Equal({"..", "song.mp3"}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   Pick(manager, "..")
+                   Raise(manager.WindowView, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal("/sdcard", manager.PathText.Text)
+                   ' New folder and rename.
+                   Pick(manager, "")
+                   Reply("NewName=Docs", "CreateB")
+                   manager.CreateNewFolderToolStripMenuItem1.PerformClick()
+                   Assert.True(Directory.Exists(Sdcard("Docs")))
+                   Pick(manager, "a.txt")
+                   Reply("NewName=b.txt", "RenameB")
+                   manager.RenameToolStripMenuItem.PerformClick()
+                   Assert.Equal("hello", File.ReadAllText(Sdcard("b.txt")))
+                   Assert.False(File.Exists(Sdcard("a.txt")))
+                   ' Copy a file into a folder, then again: the overwrite is asked and accepted.
+                   Pick(manager, "b.txt")
+                   manager.CopyStripMenuItem.PerformClick()
+                   Pick(manager, "Docs")
+                   manager.PastToolStripMenuItem2.PerformClick()
+                   Assert.True(File.Exists(Sdcard("Docs/b.txt")))
+                   Assert.True(File.Exists(Sdcard("b.txt")))
+                   Pick(manager, "Docs")
+                   Reply("YesB")
+                   manager.PastToolStripMenuItem2.PerformClick()
+                   Assert.Equal("Overwrite", Said.Last())
+                   Assert.True(File.Exists(Sdcard("Docs/b.txt")))
+                   ' Cut a folder into another; cut a file whose name exists there and refuse the overwrite.
+                   Pick(manager, "Download")
+                   manager.CutToolStripMenuItem.PerformClick()
+                   Pick(manager, "Docs")
+                   manager.PastToolStripMenuItem2.PerformClick()
+                   Assert.True(File.Exists(Sdcard("Docs/Download/song.mp3")))
+                   Assert.False(Directory.Exists(Sdcard("Download")))
+                   Pick(manager, "b.txt")
+                   manager.CutToolStripMenuItem.PerformClick()
+                   Pick(manager, "Docs")
+                   Reply("NoB")
+                   manager.PastToolStripMenuItem2.PerformClick()
+                   Assert.True(File.Exists(Sdcard("b.txt")))
+                   ' Delete.
+                   Pick(manager, "b.txt")
+                   manager.DeleteToolStripMenuItem.PerformClick()
+                   Assert.False(File.Exists(Sdcard("b.txt")))
+                   Assert.Equal({"..", "Docs"}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MovesFilesBetweenThePcAndThePhone()
+        Ui.Run(Sub()
+                   Write(PhoneFile("root/sdcard"), "photo.jpg", "jpeg")
+                   Dim pc As String = NewFolder()
+                   Dim manager As ADBFileManager = OpenManager()
+                   ' Export to a PC folder.
+                   Pick(manager, "photo.jpg")
+                   manager.FolderBrowserDialog.SelectedPath = pc
+                   manager.ExportToPcToolStripMenuItem.PerformClick()
+                   Assert.Equal("jpeg", File.ReadAllText(Path.Combine(pc, "photo.jpg")))
+                   ' Import a PC folder, and drop files onto the view.
+                   Write(pc, "album/one.jpg")
+                   Pick(manager, "")
+                   manager.FolderBrowserDialog.SelectedPath = Path.Combine(pc, "album")
+                   Reply("FolderB")
+                   manager.ImportFromPcToolStripMenuItem.PerformClick()
+                   Assert.True(File.Exists(Sdcard("album/one.jpg")))
+                   Pick(manager, "")
+                   Drop(manager.WindowView, Write(pc, "x.txt"), Write(pc, "y.txt"))
+                   Assert.True(File.Exists(Sdcard("x.txt")) And File.Exists(Sdcard("y.txt")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RefusesAPhoneInFastboot()
+        Ui.Run(Sub()
+                   SetPhone("mode", "fastboot")
+                   Dim window As Main = StartMain("fastboot")
+                   window.AdvancedOptionsB.PerformClick()
+                   Forms.AdvancedOptions.ADBFMB.PerformClick()
+                   Assert.Equal({"Seems your device is fastboot , in this mode you can't install apks"}, Said)
+                   Assert.DoesNotContain("adb -s", PhoneLog())
+               End Sub)
+    End Sub
+End Class
