@@ -8,11 +8,11 @@ Public Class FastbootRebooter
     Dim choose As String = "no"
 
     ''' <summary>
-    ''' Yes triggers Main's bootloader reboot button before recording the choice; Chooser returns no
+    ''' Yes runs Main's bootloader reboot before recording the choice; Chooser returns no
     ''' unless Yes was clicked.
     ''' </summary>
     Private Sub YesButton_Click(sender As Object, e As EventArgs) Handles YesButton.Click
-        Main.RebootBootloader.PerformClick()
+        Main.RebootBootloader_Click(sender, e)
         choose = "yes"
 
         Me.Close()

@@ -125,7 +125,11 @@ Public Class Main
         End Try
     End Function
 
-    Private Sub RebootBootloader_Click(sender As Object, e As EventArgs) Handles RebootBootloader.Click
+    ''' <summary>
+    ''' Also run by FastbootRebooter's Yes while that dialog is modal, when this window's button can't
+    ''' be pressed.
+    ''' </summary>
+    Public Sub RebootBootloader_Click(sender As Object, e As EventArgs) Handles RebootBootloader.Click
         Dim serial As String = ReadDeviceInfo(1)
         If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")

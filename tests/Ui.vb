@@ -127,14 +127,15 @@ Public Module Ui
     Public Sub PumpUntil(condition As Func(Of Boolean), Optional seconds As Integer = 10)
         Dim until As Date = Now.AddSeconds(seconds)
         Do Until condition()
-            If Now > until Then Throw New TimeoutException("condition not met")
+            If Now > until Then Throw New TimeoutException("condition not met; the phone got:" & vbLf & PhoneLog())
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
     End Sub
 
     ''' <summary>
-    ''' The next dialogs are answered with these buttons (by text or name), in order; "close" closes it.
+    ''' The next dialogs are answered with these buttons (by text or name), in order; "close" closes it,
+    ''' "wait" leaves it open.
     ''' "Name=text" first types text into the dialog's control Name.
     ''' </summary>
     Public Sub Reply(ParamArray buttons() As String)
@@ -151,7 +152,11 @@ Public Module Ui
             Seen.Add(open)
             Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Said.Add(If(text IsNot Nothing, CStr(text.GetValue(open)), open.Name))
+            ' A window with no buttons (an extraction in progress) is left to close itself, as is one
+            ' answered "wait".
+            If Replies.Count = 0 And Not Buttons(open).Any() Then Continue For
             Dim wanted As String = If(Replies.Count > 0, Replies.Dequeue(), "OK")
+            If wanted = "wait" Then Continue For
             Do While wanted.Contains("=")
                 open.Controls.Find(wanted.Split("="c)(0), True)(0).Text = wanted.Split("="c)(1)
                 wanted = Replies.Dequeue()
@@ -200,9 +205,22 @@ Public Module Files
     ''' <summary>Raises a control's event as the user's input does, e.g. Raise(view, "OnDoubleClick", EventArgs.Empty).</summary>
     Public Sub Raise(target As Control, method As String, args As EventArgs)
         Try
-            GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+            target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
         Catch ex As Reflection.TargetInvocationException
             Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
         End Try
     End Sub
+End Module
+
+Public Module Archives
+    ''' <summary>Zips a folder made from name/text pairs, e.g. Zip(path, "flash-all.bat", "fastboot -w").</summary>
+    Public Function Zip(target As String, ParamArray entries() As String) As String
+        Dim folder As String = NewFolder()
+        For i As Integer = 0 To entries.Length - 1 Step 2
+            Write(folder, entries(i), entries(i + 1))
+        Next
+        Directory.CreateDirectory(Path.GetDirectoryName(target))
+        Compression.ZipFile.CreateFromDirectory(folder, target)
+        Return target
+    End Function
 End Module
