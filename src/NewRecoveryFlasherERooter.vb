@@ -690,7 +690,8 @@ Public Class NewRecoveryFlasherERooter
         Dim answer As String = "noconn"
         If My.Computer.Network.IsAvailable = True Then
             Try
-                'Get the instructionlist
+                'Get the instructionlist, into the Recoverys folder that a new tool folder lacks
+                Directory.CreateDirectory("Recoverys")
                 downloader.DownloadFile(New Uri("http://downloads.example/TWRP/list2.txt"), "Recoverys/list")
                 answer = "downloaded"
             Catch

@@ -1,0 +1,111 @@
+Imports TOOL_ALL_IN_ONE
+
+Public Class RecoveryTests
+    Private Shared Function Partition(name As String) As String
+        Dim image As String = PhoneFile("partitions/" & name)
+        Return If(File.Exists(image), File.ReadAllText(image), Nothing)
+    End Function
+
+    Private Shared Function Booted() As String
+        Return If(File.Exists(PhoneFile("booted")), File.ReadAllText(PhoneFile("booted")), Nothing)
+    End Function
+
+    Private Shared Function Installed() As String()
+        Return If(File.Exists(PhoneFile("installed")), File.ReadAllLines(PhoneFile("installed")), {})
+    End Function
+
+    Private Shared Function OpenFlasher(mode As String) As RecoveryFlasherERooter
+        If Directory.Exists("Recoverys") Then Directory.Delete("Recoverys", True)
+        Write("Recoverys", "list", "1" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf)
+        Write("Recoverys/pixel3a", "twrp-3.3.1-sargo.img", "twrp image")
+        Dim window As Main = StartMain(mode)
+        window.RecoveryFlasherB.PerformClick()
+        Forms.RecoveryFlasherGenericChooser.RecFlasher.PerformClick()
+        Return Forms.RecoveryFlasherERooter
+    End Function
+
+    <Fact>
+    Public Sub RecoveryFlasherFlashesAndBootsTheListedTwrp()
+        Ui.Run(Sub()
+                   Dim flasher As RecoveryFlasherERooter = OpenFlasher("fastboot")
+                   Assert.Equal({"MANUAL MODE", "TWRP 3.3.1"}, flasher.ComboTWRPs.Items.Cast(Of String))
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal("No TWRP selected, please choose a TWRP!!!", Said.Last())
+                   ' The MD5 server can't be reached: "no" stops, "proceed" flashes.
+                   flasher.ComboTWRPs.SelectedItem = "TWRP 3.3.1"
+                   Reply("StopButton")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Null(Partition("recovery"))
+                   Reply("SkipButton")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal("twrp image", Partition("recovery"))
+                   Assert.Null(Booted())
+                   ' Flash and boot, then only boot.
+                   File.Delete(PhoneFile("partitions/recovery"))
+                   flasher.BoxAndBootIt.Checked = True
+                   Reply("SkipButton")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal("twrp image", Partition("recovery"))
+                   Assert.Equal("twrp image", Booted())
+                   File.Delete(PhoneFile("partitions/recovery"))
+                   File.Delete(PhoneFile("booted"))
+                   SetPhone("mode", "fastboot")
+                   flasher.BoxOnlyBootIt.Checked = True
+                   Reply("SkipButton")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Null(Partition("recovery"))
+                   Assert.Equal("twrp image", Booted())
+                   Assert.Equal({"MD5notVerified", "MD5notVerified", "MD5notVerified", "MD5notVerified"}, Said.Where(Function(s) s = "MD5notVerified"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RecoveryFlasherManualImageAndRootWithMagisk()
+        Ui.Run(Sub()
+                   Dim pc As String = NewFolder()
+                   Dim flasher As RecoveryFlasherERooter = OpenFlasher("fastboot")
+                   flasher.ComboTWRPs.SelectedItem = "MANUAL MODE"
+                   Drop(flasher.ManualBoxPath, Write(pc, "my twrp.img", "manual image"))
+                   flasher.RootBox.Checked = True
+                   flasher.ComboMagisk.SelectedItem = "MANUAL MODE"
+                   Drop(flasher.ManualMagiskBoxPath, Write(pc, "magisk.zip", "magisk"))
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal("manual image", Partition("recovery"))
+                   Assert.Equal("manual image", Booted())
+                   Assert.Equal({"/magisk.zip"}, Installed())
+               End Sub)
+    End Sub
+
+    Private Shared Function OpenNewFlasher(mode As String) As NewRecoveryFlasherERooter
+        If Directory.Exists("Recoverys") Then Directory.Delete("Recoverys", True)
+        If Directory.Exists("Magisk") Then Directory.Delete("Magisk", True)
+        Directory.CreateDirectory("Magisk")
+        Dim window As Main = StartMain(mode)
+        window.RecoveryFlasherB.PerformClick()
+        Forms.RecoveryFlasherGenericChooser.NewRecFlasher.PerformClick()
+        Return Forms.NewRecoveryFlasherERooter
+    End Function
+
+    <Fact>
+    Public Sub AbRecoveryFlasherBootsInstallsAndRootsWithDownloadedMagisk()
+        Ui.Run(Sub()
+                   Dim pc As String = NewFolder()
+                   Dim flasher As NewRecoveryFlasherERooter = OpenNewFlasher("fastboot")
+                   ' The list comes from the download server.
+                   Assert.Equal({"MANUAL MODE", "TWRP 3.3.1"}, flasher.ComboTWRPs.Items.Cast(Of String))
+                   Assert.Equal({"MANUAL MODE", "Magisk v20.4"}, flasher.ComboMagisk.Items.Cast(Of String))
+                   flasher.ComboTWRPs.SelectedItem = "MANUAL MODE"
+                   Drop(flasher.ManualBoxPath, Write(pc, "twrp.img", "ab twrp"))
+                   Drop(flasher.InstallerBoxPath, Write(pc, "twrp-installer.zip", "installer"))
+                   flasher.RootBox.Checked = True
+                   flasher.ComboMagisk.SelectedItem = "Magisk v20.4"
+                   Reply("wait")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal({"Downloader"}, Said)
+                   Assert.Equal("ab twrp", Booted())
+                   Assert.Equal({"/twrp-installer.zip", "/Magisk-v20.4.zip"}, Installed())
+                   Assert.False(File.Exists(PhoneFile("root/twrp-installer.zip")))
+                   Assert.Equal("recovery", File.ReadAllText(PhoneFile("mode")).Trim())
+               End Sub)
+    End Sub
+End Class
