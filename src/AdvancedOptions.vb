@@ -241,6 +241,11 @@ Public Class AdvancedOptions
         Shell("cmd.exe /cexplorer .", AppWinStyle.Hide, True)
     End Sub
 
+    Private Sub DeleteFilesB_Click(sender As Object, e As EventArgs) Handles DeleteFilesB.Click
+        DeleteFiles.Show()
+        DeleteFiles.BringToFront()
+    End Sub
+
     Private Sub ADBFMB_Click(sender As Object, e As EventArgs) Handles ADBFMB.Click
         ADBFileManager.Show()
         ADBFileManager.BringToFront()
