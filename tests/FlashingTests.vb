@@ -70,14 +70,16 @@ Public Class FlashingTests
     End Sub
 
     <Fact>
-    Public Sub AdvancedOptionsOpensTheToolFolderAndContact()
+    Public Sub AdvancedOptionsOpensTheToolFolderAndItsWindows()
         Ui.Run(Sub()
                    Dim window As Main = StartMain("device")
                    window.AdvancedOptionsB.PerformClick()
                    Forms.AdvancedOptions.OpenToolFolderB.PerformClick()
                    Assert.Equal(".", Opened().Trim())
                    Forms.AdvancedOptions.ContactB.PerformClick()
+                   Forms.AdvancedOptions.DeleteFilesB.PerformClick()
                    Assert.Contains("ContactForm", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+                   Assert.Contains("DeleteFiles", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
                End Sub)
     End Sub
 
