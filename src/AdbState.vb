@@ -21,12 +21,13 @@ Public Class AdbState
         Catch
         End Try
         ' Each line overwrites state, so the last line decides; with no lines, "error statecheck"
-        ' is returned.
+        ' is returned. A phone back online reads as Main.ReadDeviceInfo(2) gives it, "adb device" or
+        ' "adb recovery", which the callers compare.
         For index = 0 To temp.Length - 1
             If temp(index).Contains("device") Then
-                state = "device"
+                state = "adb device"
             ElseIf temp(index).Contains("recovery") Then
-                state = "recovery"
+                state = "adb recovery"
             ElseIf temp(index).Contains("offline") Then
                 state = "offline"
             ElseIf temp(index).Contains("unauthorized") Then

@@ -59,4 +59,22 @@ Public Class AdbJobTests
                    Assert.DoesNotContain("uninstall", PhoneLog())
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AnOfflinePhoneIsCheckedAgainBeforeItIsRefused()
+        Ui.Run(Sub()
+                   Dim window As Main = StartMain("offline")
+                   Dim folder As String = NewFolder()
+                   window.ApkInstallerB.PerformClick()
+                   Drop(Forms.ApkInstaller.ApkList, Write(folder, "com.one.apk"))
+                   ' Still unauthorized when checked again: refused.
+                   SetPhone("mode", "unauthorized")
+                   Forms.ApkInstaller.InstallButton.PerformClick()
+                   Assert.Equal({"Your phone is not in Adb or Fastboot mode"}, Said)
+                   ' Online again by the time it is checked: installed.
+                   SetPhone("mode", "device")
+                   Forms.ApkInstaller.InstallButton.PerformClick()
+                   Assert.Equal({"com.one"}, File.ReadAllLines(PhoneFile("packages")))
+               End Sub)
+    End Sub
 End Class
