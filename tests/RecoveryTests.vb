@@ -1,11 +1,6 @@
 Imports TOOL_ALL_IN_ONE
 
 Public Class RecoveryTests
-    Private Shared Function Partition(name As String) As String
-        Dim image As String = PhoneFile("partitions/" & name)
-        Return If(File.Exists(image), File.ReadAllText(image), Nothing)
-    End Function
-
     Private Shared Function Booted() As String
         Return If(File.Exists(PhoneFile("booted")), File.ReadAllText(PhoneFile("booted")), Nothing)
     End Function

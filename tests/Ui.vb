@@ -100,6 +100,12 @@ Public Module Ui
         Return Path.Combine(Stub, name)
     End Function
 
+    ''' <summary>What a phone partition holds, or Nothing when it was never flashed.</summary>
+    Public Function Partition(name As String) As String
+        Dim image As String = PhoneFile("partitions/" & name)
+        Return If(File.Exists(image), File.ReadAllText(image), Nothing)
+    End Function
+
     ''' <summary>The commands the phone received, one a line.</summary>
     Public Function PhoneLog() As String
         Return If(File.Exists(PhoneFile("log")), File.ReadAllText(PhoneFile("log")), "")
