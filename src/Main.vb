@@ -11,7 +11,8 @@ Public Class Main
         listdownloader.Download("http://downloads.example/", "DeviceList", "")
         RefreshDevices()
         Startloop()
-        If My.Settings.Username = "vuoto" Then
+        ' Mono's settings store saves an untouched default as blank, so a blank name is not logged in either.
+        If My.Settings.Username = "vuoto" Or My.Settings.Username = "" Then
             DonationLogin.Show()
             DonationLogin.BringToFront()
         End If

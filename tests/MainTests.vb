@@ -40,4 +40,19 @@ Public Class MainTests
                    Assert.Contains("DonationLogin", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LoginWindowShowsAgainAfterTheSettingsAreSavedAtTheirDefaults()
+        Ui.Run(Sub()
+                   ' A first start has no saved settings; Mono saves the untouched defaults blank.
+                   File.Delete(Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath)
+                   Dim settings = Global.TOOL_ALL_IN_ONE.My.MySettings.Default
+                   settings.Reload()
+                   settings.Save()
+                   settings.Reload()
+                   SetPhone("mode", "device")
+                   Forms.Main.Show()
+                   Assert.True(Forms.DonationLogin.Visible)
+               End Sub)
+    End Sub
 End Class

@@ -50,14 +50,16 @@ Public Class ToolTests
     End Sub
 
     <Fact>
-    Public Sub MissingDeviceListIsFetchedOnceAtStart()
+    Public Sub MissingDeviceListIsFetchedAtStart()
         Ui.Run(Sub()
                    File.Move("DeviceList", "DeviceList.kept")
                    Try
-                       StartMain("device")
-                       Assert.Equal("Internet Connection Error", Said(0))
-                       Assert.False(File.Exists("DeviceList"))
+                       Dim window As Main = StartMain("device")
+                       Assert.Empty(Said)
+                       Assert.Equal(File.ReadAllText("DeviceList.kept"), File.ReadAllText("DeviceList"))
+                       Assert.Equal("Pixel 3a", window.ReadDeviceInfo(3))
                    Finally
+                       File.Delete("DeviceList")
                        File.Move("DeviceList.kept", "DeviceList")
                    End Try
                End Sub)
