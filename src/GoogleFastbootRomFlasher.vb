@@ -326,7 +326,7 @@ Public Class GoogleFastbootRomFlasher
 
         ' This waits (True, -1) for the unlock command to finish before the flash script starts.
         ' It runs only when the model string matches exactly.
-        If Devicetype = "Pixel 2 XL" Then
+        If Devicetype = "Pixel 2XL" Then
             Dim basefastunlock As String = "cmd.exe /cfastboot flashing unlock_critical"
             Shell(basefastunlock, AppWinStyle.NormalFocus, True, -1)
         Else

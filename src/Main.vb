@@ -35,7 +35,7 @@ Public Class Main
 
     ''' <summary>
     ''' Runs adb or fastboot without a console and returns what it printed on both streams, or "" when
-    ''' it can't be started.
+    ''' it can't be started or fails.
     ''' </summary>
     Private Function RunTool(ByVal tool As String, ByVal arguments As String) As String
         Try
@@ -48,7 +48,7 @@ Public Class Main
                 Dim errors = runner.StandardError.ReadToEndAsync()
                 Dim output As String = runner.StandardOutput.ReadToEnd()
                 runner.WaitForExit()
-                Return output & errors.Result
+                Return If(runner.ExitCode = 0, output & errors.Result, "")
             End Using
         Catch
             Return ""
@@ -102,15 +102,14 @@ Public Class Main
             ElseIf info = 2 Then
                 Return row.SubItems(1).Text
             End If
-            Dim product As String = ""
-            If row.SubItems(1).Text = "fastboot" Then
+            ' The phone is asked in the mode it is in now: a tool may have rebooted it while the poll is paused.
+            Dim product As String = RunTool("adb", "-s " & row.Text & " shell getprop ro.product.device").Trim()
+            If product = "" Then
                 For Each line As String In RunTool("fastboot", "-s " & row.Text & " getvar product").Split(ChrW(10))
                     If line.StartsWith("product:") Then
                         product = Mid(line, 9).Trim()
                     End If
                 Next
-            Else
-                product = RunTool("adb", "-s " & row.Text & " shell getprop ro.product.device").Trim()
             End If
             ' DeviceList lines read "Model Name/product".
             If product <> "" And IO.File.Exists("DeviceList") Then

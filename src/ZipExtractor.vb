@@ -36,12 +36,8 @@ Public Class ZipExtractor
             Return
         End If
 
-        ' An existing destination is refused, so no earlier output is overwritten.
-        If My.Computer.FileSystem.DirectoryExists(destzip) Then
-            retval = "baseexist"
-            Me.Close()
-            Return
-        Else
+        ' An existing destination is extracted into; it is made only when missing.
+        If Not My.Computer.FileSystem.DirectoryExists(destzip) Then
             Directory.CreateDirectory(destzip)
         End If
 

@@ -102,6 +102,14 @@ Public Class FlashingTests
                    flasher.AllR.Checked = True
                    flasher.FlashB.PerformClick()
                    PumpUntil(Function() Partition("boot") = "miui boot")
+                   ' From adb mode the offered reboot to the bootloader is taken, then the script runs.
+                   File.Delete(PhoneFile("partitions/boot"))
+                   SetPhone("mode", "device")
+                   PumpUntil(Function() window.ReadDeviceInfo(2) = "adb device")
+                   Reply("YesButton")
+                   flasher.FlashB.PerformClick()
+                   PumpUntil(Function() Partition("boot") = "miui boot")
+                   Assert.Equal({"FastbootRebooter"}, Said.Skip(1))
                End Sub)
     End Sub
 
@@ -162,6 +170,30 @@ Public Class FlashingTests
                    flasher.FlashB.PerformClick()
                    PumpUntil(Function() Partition("bootloader") = "pixel bootloader")
                    Assert.True(File.Exists(Path.Combine(images, "pixel3a", "sargo-abc123", "adb.exe")))
+                   ' The same zip again, extracted anew after Delete; then a second ROM of the model beside it.
+                   File.Delete(PhoneFile("partitions/bootloader"))
+                   Reply("DeleteB")
+                   flasher.FlashB.PerformClick()
+                   PumpUntil(Function() Partition("bootloader") = "pixel bootloader")
+                   flasher.RomPath.Text = Zip(Path.Combine(pc, "sargo-def456-factory.zip"), "sargo-def456/flash-all.bat", "fastboot flash bootloader bootloader-sargo.img", "sargo-def456/bootloader-sargo.img", "new bootloader")
+                   flasher.FlashB.PerformClick()
+                   PumpUntil(Function() Partition("bootloader") = "new bootloader")
+                   Assert.Equal({"RomAlreadyExist"}, Said.Skip(1).Where(Function(s) s <> "ZipExtractor"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GoogleFlasherUnlocksCriticalOnAPixel2XL()
+        Ui.Run(Sub()
+                   SetPhone("product", "taimen")
+                   Dim window As Main = StartMain("fastboot")
+                   window.FastbootRomFlasherB.PerformClick()
+                   Forms.FastbootRomFlasherChooser.GoogleB.PerformClick()
+                   Dim flasher As GoogleFastbootRomFlasher = Forms.GoogleFastbootRomFlasher
+                   flasher.RomPath.Text = Zip(Path.Combine(NewFolder(), "taimen-abc123-factory.zip"), "taimen-abc123/flash-all.bat", "fastboot flash radio radio.img", "taimen-abc123/radio.img", "radio")
+                   flasher.FlashB.PerformClick()
+                   PumpUntil(Function() Partition("radio") = "radio")
+                   Assert.Contains("fastboot flashing unlock_critical" & vbLf & "fastboot flash radio", PhoneLog())
                End Sub)
     End Sub
 
