@@ -31,6 +31,10 @@ Public Class Downloader
         Timer1.Start()
 
         returner = "go"
+        ' A failed download leaves no partial file behind, so the callers find it missing.
+        If e.Error IsNot Nothing Then
+            File.Delete(destpath + filename)
+        End If
 
     End Sub
 

@@ -165,7 +165,7 @@ Public Class NewRecoveryFlasherERooter
         Dim twrp As String = "nothing"
         Dim lines As String() = File.ReadAllLines("Recoverys/list")
         For i = 0 To lines.Length - 1
-            If lines(i).Contains(ComboTWRPs.Text) Then
+            If lines(i).StartsWith(Replace(device.ToLower & "/", " ", "") & ComboTWRPs.Text & "\") Then
                 twrp = Replace(lines(i), Replace(device.ToLower & "/", " ", ""), "")
                 twrp = Replace(twrp, ComboTWRPs.Text & "\", "")
             End If
@@ -247,6 +247,7 @@ Public Class NewRecoveryFlasherERooter
             Dim response As HttpWebResponse = baselink.GetResponse()
             Dim reader As New StreamReader(response.GetResponseStream())
             Dim baselinks As String = reader.ReadToEnd()
+            response.Close()
             'Using Manual Magisk?
             Dim fullpathformagisk As String
             Dim filenamemagisk As String
@@ -305,7 +306,7 @@ Public Class NewRecoveryFlasherERooter
                         Exit Sub
                     End If
                 End If
-                Dim md5h As String = ""
+                Dim md5h As String = If(MagiskMD5Checkbox.Checked, "", "yes")
                 While md5h IsNot "yes"
                     md5h = MD5Check(fullpathformagisk, filenamemagisk)
                     If md5h = "yes" Then
@@ -445,7 +446,7 @@ Public Class NewRecoveryFlasherERooter
                         End If
                     End If
                     'MD5 CHECK
-                    Dim md5h As String = ""
+                    Dim md5h As String = If(MD5Checkbox.Checked, "", "yes")
                     While md5h IsNot "yes"
                         md5h = MD5Check(fullpathzip, fullnametwrp & ".zip")
                         If md5h = "yes" Then
@@ -606,6 +607,7 @@ Public Class NewRecoveryFlasherERooter
             Dim responseforgetmd5 As HttpWebResponse = reqgetmd5.GetResponse()
             Dim streamreaderforgetmd5 As New StreamReader(responseforgetmd5.GetResponseStream())
             Dim getmd5 As String = streamreaderforgetmd5.ReadToEnd()
+            responseforgetmd5.Close()
             If getmd5.Contains(CType(Returnvar, String)) Then
                 md5answer = "yes"
             Else
@@ -690,8 +692,7 @@ Public Class NewRecoveryFlasherERooter
         Dim answer As String = "noconn"
         If My.Computer.Network.IsAvailable = True Then
             Try
-                'Get the instructionlist, into the Recoverys folder that a new tool folder lacks
-                Directory.CreateDirectory("Recoverys")
+                'Get the instructionlist
                 downloader.DownloadFile(New Uri("http://downloads.example/TWRP/list2.txt"), "Recoverys/list")
                 answer = "downloaded"
             Catch
@@ -712,6 +713,7 @@ Public Class NewRecoveryFlasherERooter
                 Dim responseversion As HttpWebResponse = reqversion.GetResponse()
                 Dim filess As StreamReader = New System.IO.StreamReader(responseversion.GetResponseStream())
                 Dim fi As String = filess.ReadToEnd()
+                responseversion.Close()
 
                 'From the list
                 Dim lines As String() = System.IO.File.ReadAllLines("Recoverys/list")

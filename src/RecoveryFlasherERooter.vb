@@ -350,7 +350,7 @@ Public Class RecoveryFlasherERooter
                     End If
                 End If
 
-                Dim Allow2 As String = ""
+                Dim Allow2 As String = If(MagiskMD5Checkbox.Checked, "", "yes")
                 While Allow2 IsNot "yes"
                     Allow2 = MD5Check(imagepath, rootnamefile)
                     If Allow2 = "yes" Then
@@ -454,7 +454,7 @@ Public Class RecoveryFlasherERooter
                     End If
 
 
-                    Dim Allow As String = ""
+                    Dim Allow As String = If(MD5Checkbox.Checked, "", "yes")
                     While Allow IsNot "yes"
                         Allow = MD5Check(imagepath, deviceimage)
                         If Allow = "yes" Then
@@ -616,7 +616,7 @@ Public Class RecoveryFlasherERooter
 
         Dim list() As String = File.ReadAllLines("Recoverys/list")
         For i As Integer = 0 To list.Length - 1
-            If list(i).Contains(ComboTWRPs.Text) = True Then
+            If list(i).StartsWith(Replace(device.ToLower & "/", " ", "") & ComboTWRPs.Text & "\") = True Then
                 RECnamefile = Replace(list(i), Replace(device.ToLower & "/", " ", ""), "")
                 RECnamefile = Replace(RECnamefile, ComboTWRPs.Text & "\", "")
             End If

@@ -10,8 +10,9 @@ Public Class RecoveryTests
     End Function
 
     Private Shared Function OpenFlasher(mode As String) As RecoveryFlasherERooter
-        If Directory.Exists("Recoverys") Then Directory.Delete("Recoverys", True)
-        Write("Recoverys", "list", "1" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf)
+        Empty("Recoverys")
+        Write("Recoverys", "list", "1" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "pixel3axl/TWRP 3.3.1\twrp-3.3.1-bonito.img" & vbLf &
+              "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf & "magisk/Magisk v20.4\Magisk-v20.4.zip" & vbLf)
         Write("Recoverys/pixel3a", "twrp-3.3.1-sargo.img", "twrp image")
         Dim window As Main = StartMain(mode)
         window.RecoveryFlasherB.PerformClick()
@@ -50,6 +51,12 @@ Public Class RecoveryTests
                    flasher.FlashButton.PerformClick()
                    Assert.Null(Partition("recovery"))
                    Assert.Equal("twrp image", Booted())
+                   ' With the MD5 box unchecked there is no check.
+                   File.Delete(PhoneFile("booted"))
+                   SetPhone("mode", "fastboot")
+                   flasher.MD5Checkbox.Checked = False
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal("twrp image", Booted())
                    Assert.Equal({"MD5notVerified", "MD5notVerified", "MD5notVerified", "MD5notVerified"}, Said.Where(Function(s) s = "MD5notVerified"))
                End Sub)
     End Sub
@@ -71,10 +78,23 @@ Public Class RecoveryTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RecoveryFlasherRefusesAFailedMagiskDownload()
+        Ui.Run(Sub()
+                   Empty("Magisk")
+                   Dim flasher As RecoveryFlasherERooter = OpenFlasher("recovery")
+                   flasher.OnlyRootCheck.Checked = True
+                   flasher.ComboMagisk.SelectedItem = "Magisk v20.4"
+                   ' The files repository can't be reached: the download fails.
+                   Reply("wait", "SkipButton")
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal({"Downloader", "Error during the download, try again"}, Said.Skip(1))
+                   Assert.Empty(Installed())
+               End Sub)
+    End Sub
+
     Private Shared Function OpenNewFlasher(mode As String) As NewRecoveryFlasherERooter
-        If Directory.Exists("Recoverys") Then Directory.Delete("Recoverys", True)
-        If Directory.Exists("Magisk") Then Directory.Delete("Magisk", True)
-        Directory.CreateDirectory("Magisk")
+        Empty("Magisk")
         Dim window As Main = StartMain(mode)
         window.RecoveryFlasherB.PerformClick()
         Forms.RecoveryFlasherGenericChooser.NewRecFlasher.PerformClick()
@@ -85,6 +105,7 @@ Public Class RecoveryTests
     Public Sub AbRecoveryFlasherBootsInstallsAndRootsWithDownloadedMagisk()
         Ui.Run(Sub()
                    Dim pc As String = NewFolder()
+                   Empty("Recoverys")
                    Dim flasher As NewRecoveryFlasherERooter = OpenNewFlasher("fastboot")
                    ' The list comes from the download server.
                    Assert.Equal({"MANUAL MODE", "TWRP 3.3.1"}, flasher.ComboTWRPs.Items.Cast(Of String))
@@ -101,6 +122,29 @@ Public Class RecoveryTests
                    Assert.Equal({"/twrp-installer.zip", "/Magisk-v20.4.zip"}, Installed())
                    Assert.False(File.Exists(PhoneFile("root/twrp-installer.zip")))
                    Assert.Equal("recovery", File.ReadAllText(PhoneFile("mode")).Trim())
+                   ' Each press asks the server again.
+                   PumpUntil(Function() Forms.Main.ReadDeviceInfo(2) = "adb recovery")
+                   flasher.OnlyRootCheck.Checked = True
+                   flasher.FlashButton.PerformClick()
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal(4, Installed().Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbRecoveryFlasherBootsTheChosenModelsTwrpWithoutMD5Check()
+        Ui.Run(Sub()
+                   Empty("Recoverys")
+                   ' The list is up to date with the server's version, and the TWRP already downloaded.
+                   Write("Recoverys", "list", "3" & vbLf & "pixel3a/TWRP 3.3.1\twrp-sargo" & vbLf & "pixel3axl/TWRP 3.3.1\twrp-bonito" & vbLf)
+                   Zip(Path.GetFullPath("Recoverys/pixel3a/twrp-sargo.zip"), "twrp-sargo.img", "sargo twrp", "twrp-sargo.img.zip", "installer")
+                   Dim flasher As NewRecoveryFlasherERooter = OpenNewFlasher("fastboot")
+                   flasher.ComboTWRPs.SelectedItem = "TWRP 3.3.1"
+                   flasher.BoxOnlyBootIt.Checked = True
+                   flasher.MD5Checkbox.Checked = False
+                   flasher.FlashButton.PerformClick()
+                   Assert.Empty(Said)
+                   Assert.Equal("sargo twrp", Booted())
                End Sub)
     End Sub
 End Class

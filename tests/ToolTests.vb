@@ -4,9 +4,11 @@ Public Class ToolTests
     <Fact>
     Public Sub DeleteFilesEmptiesTheChosenFolders()
         Ui.Run(Sub()
-                   For Each folder As String In {"Recoverys", "Factory_images", "Magisk", "Drivers"}
+                   For Each folder As String In {"Factory_images", "Drivers"}
                        If Directory.Exists(folder) Then Directory.Delete(folder, True)
                    Next
+                   Empty("Recoverys")
+                   Empty("Magisk")
                    Write("Recoverys", "list", "pixel3a/twrp.img\x")
                    Write("Recoverys/pixel3a", "twrp.img")
                    Write("Recoverys/unlisted", "twrp.img")

@@ -194,6 +194,16 @@ Public Module Files
         Return folder
     End Function
 
+    ''' <summary>Empties a folder that the build put in the tool folder; the folder stays.</summary>
+    Public Sub Empty(folder As String)
+        For Each inner As String In Directory.GetDirectories(folder)
+            Directory.Delete(inner, True)
+        Next
+        For Each file As String In Directory.GetFiles(folder)
+            IO.File.Delete(file)
+        Next
+    End Sub
+
     Public Function Write(folder As String, name As String, Optional text As String = "data") As String
         Dim target As String = Path.Combine(folder, name)
         Directory.CreateDirectory(Path.GetDirectoryName(target))
