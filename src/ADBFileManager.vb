@@ -138,7 +138,7 @@ Public Class ADBFileManager
                 filename = lines2checkdir(q).Replace("ls: //", "").Replace(": Permission denied", "").Replace(": No such file or directory", "")
                 filetype = 1
             Else
-                If lines2checkdir(q).Replace(" ", "") = "" Or lines2checkdir(q).Contains("total") Then
+                If lines2checkdir(q).Replace(" ", "") = "" Or lines2checkdir(q).StartsWith("total ") Then
                     Continue For
                 End If
                 'Solve 2 problem
@@ -220,10 +220,12 @@ Public Class ADBFileManager
         If PathText.Text = "" Then
             ' An empty path always becomes the root.
             PathText.Text = "/"
+            PathText.SelectionStart = PathText.Text.Length
         ElseIf PathText.Text.Contains("//") Then
             ' Setting Text raises this handler again, so the replacement repeats until no "//" is
             ' left: "///" becomes "//" and then "/".
             PathText.Text = PathText.Text.Replace("//", "/")
+            PathText.SelectionStart = PathText.Text.Length
         End If
     End Sub
     Private Sub WindowView_DoubleClick(sender As Object, e As EventArgs) Handles WindowView.DoubleClick
@@ -619,7 +621,8 @@ Public Class ADBFileManager
     Private Sub PastItem()
         ' Taken before the call because the refresh inside the operation reloads the view and
         ' changes nextpath.
-        Dim nnextpath As String = nextpath
+        ' A selected file is no folder: the paste then goes into the current folder.
+        Dim nnextpath As String = If(WindowView.SelectedItems.Count > 0 AndAlso WindowView.SelectedItems(0).ImageIndex <> 0, newpath, nextpath)
         ' A "delete" or "rename" left in slot 2 matches no branch and ends in the message below.
         If (CDbl(tobechanged(1)) = 0 And tobechanged(2) = "cut") Then
             MoveDir(tobechanged(0), nnextpath)
@@ -684,25 +687,20 @@ Public Class ADBFileManager
             End If
             OpenFolder()
         ElseIf e.KeyCode = Keys.Cancel Or e.KeyCode = Keys.Delete Then
-            Dim path = nextpath.Split("/")
-            Dim final As String = path(path.Length - 1)
-            ' Delete, copy and cut need a real item: nothing is done on empty space or on "..".
-            If nextpath = "" Or emptyspace = True Or final = ".." Then
+            ' Delete, copy and cut need a real item: nothing is done on empty space, on "..", or
+            ' with nothing selected.
+            If nextpath = "" Or emptyspace = True Or WindowView.SelectedItems.Count = 0 OrElse WindowView.SelectedItems(0).Text = ".." Then
                 Return
             End If
             setfile("delete")
             DeleteFile(tobechanged(0))
         ElseIf e.KeyCode = Keys.C AndAlso e.Modifiers = Keys.Control Then
-            Dim path = nextpath.Split("/")
-            Dim final As String = path(path.Length - 1)
-            If nextpath = "" Or emptyspace = True Or final = ".." Then
+            If nextpath = "" Or emptyspace = True Or WindowView.SelectedItems.Count = 0 OrElse WindowView.SelectedItems(0).Text = ".." Then
                 Return
             End If
             setfile("copy")
         ElseIf e.KeyCode = Keys.X AndAlso e.Modifiers = Keys.Control Then
-            Dim path = nextpath.Split("/")
-            Dim final As String = path(path.Length - 1)
-            If nextpath = "" Or emptyspace = True Or final = ".." Then
+            If nextpath = "" Or emptyspace = True Or WindowView.SelectedItems.Count = 0 OrElse WindowView.SelectedItems(0).Text = ".." Then
                 Return
             End If
             setfile("cut")

@@ -84,6 +84,40 @@ Public Class FileManagerTests
     End Sub
 
     <Fact>
+    Public Sub KeysPasteListingAndTypedPathStayInBounds()
+        Ui.Run(Sub()
+                   Write(PhoneFile("root/sdcard/docs"), "n.txt", "note")
+                   Write(PhoneFile("root/sdcard"), "a-total.txt", "a")
+                   Write(PhoneFile("root/sdcard"), "b.txt", "bee")
+                   Dim manager As ADBFileManager = OpenManager()
+                   Dim press = Sub(key As Keys) Raise(manager.WindowView, "OnKeyDown", New KeyEventArgs(key))
+                   ' Only ls's "total" header is left out.
+                   Assert.Equal({"..", "a-total.txt", "b.txt", "docs"}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   ' A paste with a file selected goes into the current folder, where a-total.txt is: asked, refused.
+                   Pick(manager, "a-total.txt")
+                   press(Keys.C Or Keys.Control)
+                   Pick(manager, "b.txt")
+                   Reply("NoB")
+                   press(Keys.V Or Keys.Control)
+                   Assert.Equal({"Overwrite"}, Said)
+                   Assert.Equal("bee", File.ReadAllText(Sdcard("b.txt")))
+                   ' Delete at once after opening a folder (nothing selected), then on "..": nothing is deleted.
+                   Pick(manager, "docs")
+                   Raise(manager.WindowView, "OnDoubleClick", EventArgs.Empty)
+                   press(Keys.Delete)
+                   Pick(manager, "..")
+                   press(Keys.Delete)
+                   Assert.True(File.Exists(Sdcard("docs/n.txt")))
+                   ' A path typed into the emptied box.
+                   manager.PathText.Text = ""
+                   For Each typed As Char In "/sdcard/docs"
+                       manager.PathText.SelectedText = typed
+                   Next
+                   Assert.Equal("/sdcard/docs", manager.PathText.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MovesFilesBetweenThePcAndThePhone()
         Ui.Run(Sub()
                    Write(PhoneFile("root/sdcard"), "photo.jpg", "jpeg")
