@@ -103,8 +103,9 @@ Public Class Main
                 Return row.SubItems(1).Text
             End If
             ' The phone is asked in the mode it is in now: a tool may have rebooted it while the poll is paused.
+            ' fastboot -s waits for a phone that is not in the bootloader, so it is asked only for a listed one.
             Dim product As String = RunTool("adb", "-s " & row.Text & " shell getprop ro.product.device").Trim()
-            If product = "" Then
+            If product = "" AndAlso RunTool("fastboot", "devices").Contains(row.Text & ChrW(9)) Then
                 For Each line As String In RunTool("fastboot", "-s " & row.Text & " getvar product").Split(ChrW(10))
                     If line.StartsWith("product:") Then
                         product = Mid(line, 9).Trim()

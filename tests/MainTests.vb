@@ -15,6 +15,13 @@ Public Class MainTests
                    SetPhone("mode", "fastboot")
                    PumpUntil(Function() window.ReadDeviceInfo(2) = "fastboot")
                    Assert.Equal("Pixel 3a", window.ReadDeviceInfo(3))
+                   ' Outside the bootloader fastboot -s would wait for ever: the hand-chosen model is given.
+                   SetPhone("mode", "sideload")
+                   PumpUntil(Function() window.ReadDeviceInfo(2) = "sideload")
+                   window.model2 = "OnePlus 6T"
+                   File.Delete(PhoneFile("log"))
+                   Assert.Equal("OnePlus 6T", window.ReadDeviceInfo(3))
+                   Assert.DoesNotContain("fastboot -s", PhoneLog())
                    SetPhone("mode", "none")
                    PumpUntil(Function() window.ReadDeviceInfo(1) = "nodevicef")
                End Sub)
