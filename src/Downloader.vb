@@ -13,7 +13,8 @@ Public Class Downloader
 
     Private Sub Downloader_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Path and URL are built by plain concatenation, so ValueAssign must run before the form
-        ' loads and baselink and destpath need their own trailing separators.
+        ' loads and baselink and destpath need their own trailing separators. The folder is made when missing.
+        Directory.CreateDirectory(destpath)
         filedownloader.DownloadFileAsync(New Uri(baselink + filename), destpath + filename)
     End Sub
 

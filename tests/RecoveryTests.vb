@@ -11,8 +11,9 @@ Public Class RecoveryTests
 
     Private Shared Function OpenFlasher(mode As String) As RecoveryFlasherERooter
         Empty("Recoverys")
-        Write("Recoverys", "list", "1" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "pixel3axl/TWRP 3.3.1\twrp-3.3.1-bonito.img" & vbLf &
-              "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf & "magisk/Magisk v20.4\Magisk-v20.4.zip" & vbLf)
+        ' The files repository's version, so the list is kept; its Magisk is not in the repository.
+        Write("Recoverys", "list", "4" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "pixel3axl/TWRP 3.3.1\twrp-3.3.1-bonito.img" & vbLf &
+              "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf & "magisk/Magisk v9.9\Magisk-v9.9.zip" & vbLf)
         Write("Recoverys/pixel3a", "twrp-3.3.1-sargo.img", "twrp image")
         Dim window As Main = StartMain(mode)
         window.RecoveryFlasherB.PerformClick()
@@ -27,7 +28,7 @@ Public Class RecoveryTests
                    Assert.Equal({"MANUAL MODE", "TWRP 3.3.1"}, flasher.ComboTWRPs.Items.Cast(Of String))
                    flasher.FlashButton.PerformClick()
                    Assert.Equal("No TWRP selected, please choose a TWRP!!!", Said.Last())
-                   ' The MD5 server can't be reached: "no" stops, "proceed" flashes.
+                   ' The repository has no MD5 of this image: "no" stops, "proceed" flashes.
                    flasher.ComboTWRPs.SelectedItem = "TWRP 3.3.1"
                    Reply("StopButton")
                    flasher.FlashButton.PerformClick()
@@ -84,12 +85,27 @@ Public Class RecoveryTests
                    Empty("Magisk")
                    Dim flasher As RecoveryFlasherERooter = OpenFlasher("recovery")
                    flasher.OnlyRootCheck.Checked = True
-                   flasher.ComboMagisk.SelectedItem = "Magisk v20.4"
-                   ' The files repository can't be reached: the download fails.
+                   flasher.ComboMagisk.SelectedItem = "Magisk v9.9"
+                   ' The files repository has no such zip: the download fails.
                    Reply("wait", "SkipButton")
                    flasher.FlashButton.PerformClick()
-                   Assert.Equal({"Downloader", "Error during the download, try again"}, Said.Skip(1))
+                   Assert.Equal({"Downloader", "Error during the download, try again"}, Said)
                    Assert.Empty(Installed())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RecoveryFlasherDownloadsTheListedTwrpFromTheFilesRepository()
+        Ui.Run(Sub()
+                   Empty("Recoverys")
+                   StartMain("fastboot").RecoveryFlasherB.PerformClick()
+                   Forms.RecoveryFlasherGenericChooser.RecFlasher.PerformClick()
+                   ' The list, the image (into the model's new folder) and its MD5 come from the repository.
+                   Forms.RecoveryFlasherERooter.ComboTWRPs.SelectedItem = "TWRP 3.3.1"
+                   Reply("wait")
+                   Forms.RecoveryFlasherERooter.FlashButton.PerformClick()
+                   Assert.Equal({"Downloader"}, Said)
+                   Assert.Equal(File.ReadAllText("Recoverys/pixel3a/twrp-3.3.1-0-sargo.img"), Partition("recovery"))
                End Sub)
     End Sub
 
