@@ -9,7 +9,7 @@ Public Class ADBFileManager
     Private Sub ADBFileManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The view always opens at /sdcard.
         PathText.Text = "/sdcard"
-        ShowB.PerformClick()
+        ShowB_Click(ShowB, EventArgs.Empty)
     End Sub
     Private Sub ShowB_Click(sender As Object, e As EventArgs) Handles ShowB.Click
         Dim path = PathText.Text.Split("/")
@@ -272,11 +272,11 @@ Public Class ADBFileManager
         Dim id As String = Main.ReadDeviceInfo(1)
         ' cp and mv into a folder keep the item's name, so the check is on the folder plus that
         ' name.
-        If Overwrite(apath2 & "/" & IO.Path.GetFileName(apath), id) = False Then
+        If Overwrite(apath2 & "/" & IO.Path.GetFileName(apath), id, apath) = False Then
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("cp -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "copyfile", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("cp -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "copyfile", True, True)
         If Not IO.File.Exists("copyfile") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("copyfile")
@@ -296,11 +296,11 @@ Public Class ADBFileManager
         End If
         Main.Closeloop()
         Dim id As String = Main.ReadDeviceInfo(1)
-        If Overwrite(apath2 & "/" & IO.Path.GetFileName(apath), id) = False Then
+        If Overwrite(apath2 & "/" & IO.Path.GetFileName(apath), id, apath) = False Then
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movefile", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movefile", True, True)
         If Not IO.File.Exists("movefile") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("movefile")
@@ -323,11 +323,11 @@ Public Class ADBFileManager
         Dim split = apath.Split("/")
         Dim path = split(split.Length - 1)
 
-        If Overwrite(apath2 & "/" & path, id) = False Then
+        If Overwrite(apath2 & "/" & path, id, apath) = False Then
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("cp -rf '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "copydir", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("cp -rf '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "copydir", True, True)
         If Not IO.File.Exists("copydir") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("copydir")
@@ -349,11 +349,11 @@ Public Class ADBFileManager
         Dim id As String = Main.ReadDeviceInfo(1)
         Dim split = apath.Split("/")
         Dim path = split(split.Length - 1)
-        If Overwrite(apath2 & "/" & path, id) = False Then
+        If Overwrite(apath2 & "/" & path, id, apath) = False Then
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movedir", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "movedir", True, True)
         If Not IO.File.Exists("movedir") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("movedir")
@@ -403,11 +403,11 @@ Public Class ADBFileManager
             If lines.Length = 0 Then
                 'Do Nothing
             Else
-                For i As Integer = 0 To lines.Length
-                    If lines(0).ToLower.Contains("permission denied") Then
+                For i As Integer = 0 To lines.Length - 1
+                    If lines(i).ToLower.Contains("permission denied") Then
                         MsgBox("Unable to delete File or Folder, permission denied")
                         Exit For
-                    ElseIf lines(0).ToLower.Contains("no such file or directory") Then
+                    ElseIf lines(i).ToLower.Contains("no such file or directory") Then
                         MsgBox("Unable to delete File or Folder, no such file or directory")
                         Exit For
                     End If
@@ -425,11 +425,11 @@ Public Class ADBFileManager
         Main.Closeloop()
         Dim id As String = Main.ReadDeviceInfo(1)
         ' Here apath2 is the full new path, unlike copy and move, which pass the target folder.
-        If Overwrite(apath2, id) = False Then
+        If Overwrite(apath2, id, apath) = False Then
             Main.Startloop()
             Return
         End If
-        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "rename", True, False)
+        RunAdb("-s " & QuoteArg(id) & " shell " & QuoteArg("mv -f '" & EscapeQuote(apath) & "' '" & EscapeQuote(apath2) & "'"), "rename", True, True)
         If Not IO.File.Exists("rename") Then
         Else
             Dim lines() As String = IO.File.ReadAllLines("rename")
@@ -508,7 +508,7 @@ Public Class ADBFileManager
         Main.Startloop()
         Return "ok"
     End Function
-    Private Function Overwrite(apath As String, id As String) As Boolean
+    Private Function Overwrite(apath As String, id As String, Optional source As String = Nothing) As Boolean
         Dim status As String = CheckExistentDestination(apath)
         If status = "ok" Then
             Return True
@@ -520,9 +520,9 @@ Public Class ADBFileManager
             mesage.ShowDialog()
             Dim value As Boolean = mesage.ReturnValue
             If value = True Then
-                ' The existing destination is removed before the copy or move runs; declining
-                ' leaves both untouched.
-                Shell("adb -s " & QuoteArg(id) & " shell " & QuoteArg("rm -rf '" & EscapeQuote(apath) & "'"), vbHide, True)
+                ' The existing destination is removed before the copy or move runs, unless it is the
+                ' item itself; declining leaves both untouched.
+                If apath <> source Then Shell("adb -s " & QuoteArg(id) & " shell " & QuoteArg("rm -rf '" & EscapeQuote(apath) & "'"), vbHide, True)
             ElseIf value = False Then
                 Return False
             Else
@@ -651,8 +651,7 @@ Public Class ADBFileManager
         'Pull'
         Dim pcpath As String = ""
         Dim phonepath = nextpath
-        ' The target folder is whatever SelectedPath holds after the dialog closes.
-        FolderBrowserDialog.ShowDialog()
+        If FolderBrowserDialog.ShowDialog() <> DialogResult.OK Then Return
         pcpath = FolderBrowserDialog.SelectedPath
         PullFile(phonepath, pcpath)
     End Sub
@@ -667,10 +666,10 @@ Public Class ADBFileManager
         If TFOF = "" Then
             Return
         ElseIf TFOF = "folder" Then
-            FolderBrowserDialog.ShowDialog()
+            If FolderBrowserDialog.ShowDialog() <> DialogResult.OK Then Return
             pcpath = FolderBrowserDialog.SelectedPath
         ElseIf TFOF = "file" Then
-            OpenFileDialog.ShowDialog()
+            If OpenFileDialog.ShowDialog() <> DialogResult.OK Then Return
             pcpath = OpenFileDialog.FileName
         Else
             MsgBox("Error")

@@ -25,9 +25,8 @@ Public Class AdvancedOptions
     Private Sub FManagerP_Click(sender As Object, e As EventArgs) Handles FManagerP.Click
         FDialogP.DefaultExt = ".img"
         FDialogP.Filter = "File Image|*.img"
-        FDialogP.ShowDialog()
-        ' The dialog result is not checked, so after Cancel the box gets an empty name on first
-        ' use, and the flash buttons report no file.
+        ' A cancelled dialog leaves the box as it was.
+        If FDialogP.ShowDialog() <> DialogResult.OK Then Exit Sub
         FilePathBox.Text = FDialogP.FileName
     End Sub
 
@@ -49,7 +48,7 @@ Public Class AdvancedOptions
     Private Sub FManagerS_Click(sender As Object, e As EventArgs) Handles FManagerS.Click
         FDialogS.DefaultExt = ".zip"
         FDialogS.Filter = "File Zip|*.zip"
-        FDialogS.ShowDialog()
+        If FDialogS.ShowDialog() <> DialogResult.OK Then Exit Sub
         ZipPathBox.Text = FDialogS.FileName
     End Sub
 

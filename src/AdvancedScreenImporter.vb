@@ -1,7 +1,7 @@
 Public Class AdvancedScreenImporter
     Private Sub AdvancedScreenImporter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Destbox.Text = My.Forms.ScreenShootsTaker.DestPathBox.Text
-        CheckB.PerformClick()
+        CheckB_Click(CheckB, EventArgs.Empty)
     End Sub
 
     Private Sub CheckB_Click(sender As Object, e As EventArgs) Handles CheckB.Click
@@ -79,7 +79,7 @@ Public Class AdvancedScreenImporter
     End Sub
 
     Private Sub DialogButton_Click(sender As Object, e As EventArgs) Handles DialogButton.Click
-        FolderChooserDialog.ShowDialog()
+        If FolderChooserDialog.ShowDialog() <> DialogResult.OK Then Return
         Destbox.Text = FolderChooserDialog.SelectedPath
     End Sub
 
@@ -156,8 +156,9 @@ Public Class AdvancedScreenImporter
                 If Not IsSafeArgument(scrn) Then
                     Continue For
                 End If
-                Shell("cmd.exe /c" + "adb -s " + state + " pull " + "/sdcard/Screenshots_tool/" + scrn + " " + """" + dir + """", AppWinStyle.Hide, True)
-                If RemoveBox.Checked = True Then
+                Shell("cmd.exe /c" + "adb -s " + state + " pull " + "/sdcard/Screenshots_tool/" + scrn + " " + """" + dir + If(dir.EndsWith("\"), "\", "") + """", AppWinStyle.Hide, True)
+                ' Removed from the phone only once its copy is on the PC.
+                If RemoveBox.Checked = True And System.IO.File.Exists(System.IO.Path.Combine(dir, scrn)) Then
                     Shell("cmd.exe /c" + "adb -s " + state + " shell " + """" + "rm /sdcard/Screenshots_tool/" + scrn + """", AppWinStyle.Hide, True)
                 Else
 

@@ -10,7 +10,7 @@ Public Class ApkInstaller
         ApkFileDialog.DefaultExt = ".apk"
         ApkFileDialog.Filter = "File Apk|*.apk"
 
-        ApkFileDialog.ShowDialog()
+        If ApkFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         For Each apk In ApkFileDialog.FileNames
             ' The comparison is case-sensitive, so only a lowercase ".apk" is added.
@@ -132,6 +132,11 @@ Public Class ApkInstaller
                 ' SubItems(0) is the empty checkbox column; index 1 holds the path.
                 cart = ApkList.Items.Item(i).SubItems(1).Text
                 Try
+                    ' cmd.exe takes at most 8191 characters a line, so a long list runs in several consoles.
+                    If command.Length > 7000 Then
+                        Shell(command, AppWinStyle.NormalFocus, True)
+                        command = "cmd.exe /cTITLE APK Installer & @echo off"
+                    End If
                     ' Paths and serial are quoted so spaces survive; "&" runs each install even if
                     ' an earlier one fails.
                     command = command + " & echo Installing: " + vir + cart + vir + " & adb -s " + vir + serient + vir + " install " + OtherC + vir + cart + vir

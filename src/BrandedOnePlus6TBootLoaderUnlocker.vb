@@ -120,7 +120,7 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
 
         OpenFileDialogToken.DefaultExt = ".bin"
         OpenFileDialogToken.Filter = "File Image|*.bin"
-        OpenFileDialogToken.ShowDialog()
+        If OpenFileDialogToken.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The extension check is case-sensitive, so ".BIN" is rejected.
         If IO.Path.GetExtension(OpenFileDialogToken.FileName) = ".bin" Then
             TextBoxTokenPath.Text = OpenFileDialogToken.FileName

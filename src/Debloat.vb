@@ -10,7 +10,7 @@ Public Class Debloat
     Private Sub SelectDlist_Click(sender As Object, e As EventArgs) Handles SelectDlist.Click
         DListFileDialog.DefaultExt = ".txt"
         DListFileDialog.Filter = "File Image|*.txt"
-        DListFileDialog.ShowDialog()
+        If DListFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         DListT.Text = DListFileDialog.FileName
     End Sub
 
@@ -87,6 +87,11 @@ Public Class Debloat
             ' Contains is a substring test, so an entry also passes when it is only part of an
             ' installed name.
             If Packages(i) <> "" And list.Contains(Packages(i)) And SafeArg.IsMatch(Packages(i)) Then
+                ' cmd.exe takes at most 8191 characters a line, so a long list runs in several consoles.
+                If manager2.Length > 7000 Then
+                    Shell(manager2, AppWinStyle.NormalFocus, True)
+                    manager2 = "cmd.exe /c@echo off"
+                End If
                 manager2 = manager2 & " & echo " & "Uninstalling " & Packages(i) & "... & adb -s " & sNUM & ("" & " shell pm uninstall -k --user 0 " & Packages(i))
             End If
         Next

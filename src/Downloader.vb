@@ -31,7 +31,8 @@ Public Class Downloader
         Timer1.Interval = 1000
         Timer1.Start()
 
-        returner = "go"
+        ' A stopped download stays "delete"; a failed one is "error" for the callers.
+        If Not e.Cancelled Then returner = If(e.Error Is Nothing, "go", "error")
         ' A failed download leaves no partial file behind, so the callers find it missing.
         If e.Error IsNot Nothing Then
             File.Delete(destpath + filename)
@@ -71,7 +72,7 @@ Public Class Downloader
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Returns go once the completed event has fired, otherwise delete.
+    ''' Returns go once the download has completed, error when it failed, otherwise delete.
     ''' </summary>
     Public Function ReturnValue() As String
         Return returner

@@ -3,8 +3,8 @@ Public Class GenericFastbootRomFlasher
     Private Sub DialogB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DialogB.Click
         RomDialoger.DefaultExt = ".zip"
         RomDialoger.Filter = "File Zip|*.zip"
-        RomDialoger.ShowDialog()
-        ' ShowDialog's result is not checked, so a cancel copies whatever FileName already holds.
+        ' A cancelled dialog leaves the box as it was.
+        If RomDialoger.ShowDialog() <> DialogResult.OK Then Exit Sub
         RomPath.Text = RomDialoger.FileName
     End Sub
 
@@ -355,19 +355,27 @@ jump:
             My.Computer.FileSystem.FileExists(Destdir + FFwname + "/source.properties") And
             My.Computer.FileSystem.FileExists(Destdir + FFwname + "/sqlite3.exe") Then
         Else
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/adb.exe", Destdir + FFwname + "/adb.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/fastboot.exe", Destdir + FFwname + "/fastboot.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/AdbWinApi.dll", Destdir + FFwname + "/AdbWinApi.dll", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/AdbWinUsbApi.dll", Destdir + FFwname + "/AdbWinUsbApi.dll", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/libwinpthread-1.dll", Destdir + FFwname + "/libwinpthread-1.dll", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/dmtracedump.exe", Destdir + FFwname + "/dmtracedump.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/etc1tool.exe", Destdir + FFwname + "/etc1tool.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/hprof-conv.exe", Destdir + FFwname + "/hprof-conv.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/make_f2fs.exe", Destdir + FFwname + "/make_f2fs.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/mke2fs.conf", Destdir + FFwname + "/mke2fs.conf", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/mke2fs.exe", Destdir + FFwname + "/mke2fs.exe", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/source.properties", Destdir + FFwname + "/source.properties", True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath + "/sqlite3.exe", Destdir + FFwname + "/sqlite3.exe", True)
+            Try
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/adb.exe", Destdir + FFwname + "/adb.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/fastboot.exe", Destdir + FFwname + "/fastboot.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/AdbWinApi.dll", Destdir + FFwname + "/AdbWinApi.dll", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/AdbWinUsbApi.dll", Destdir + FFwname + "/AdbWinUsbApi.dll", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/libwinpthread-1.dll", Destdir + FFwname + "/libwinpthread-1.dll", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/dmtracedump.exe", Destdir + FFwname + "/dmtracedump.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/etc1tool.exe", Destdir + FFwname + "/etc1tool.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/hprof-conv.exe", Destdir + FFwname + "/hprof-conv.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/make_f2fs.exe", Destdir + FFwname + "/make_f2fs.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/mke2fs.conf", Destdir + FFwname + "/mke2fs.conf", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/mke2fs.exe", Destdir + FFwname + "/mke2fs.exe", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/source.properties", Destdir + FFwname + "/source.properties", True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath + "/sqlite3.exe", Destdir + FFwname + "/sqlite3.exe", True)
+            Catch ex As Exception
+                MsgBox("Unable to copy adb and fastboot files into the rom folder: " & ex.Message)
+                FlashB.Enabled = True
+                FlashB.Text = "Flash Rom"
+                Main.Startloop()
+                Exit Sub
+            End Try
         End If
 
 

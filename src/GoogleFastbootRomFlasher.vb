@@ -48,9 +48,8 @@ Public Class GoogleFastbootRomFlasher
     Private Sub DialogB_Click(sender As Object, e As EventArgs) Handles DialogB.Click
         RomDialoger.DefaultExt = ".zip"
         RomDialoger.Filter = "File Zip|*.zip"
-        RomDialoger.ShowDialog()
-        ' The dialog result is ignored, so after Cancel the box takes whatever FileName already
-        ' holds.
+        ' A cancelled dialog leaves the box as it was.
+        If RomDialoger.ShowDialog() <> DialogResult.OK Then Exit Sub
         RomPath.Text = RomDialoger.FileName
     End Sub
 
@@ -297,19 +296,27 @@ Public Class GoogleFastbootRomFlasher
         Else
             ' The script is started from the rom folder, so adb, fastboot and their DLLs are
             ' placed beside it.
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/adb.exe", PathRomDestination & FilenameRom & "/adb.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/fastboot.exe", PathRomDestination & FilenameRom & "/fastboot.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinApi.dll", PathRomDestination & FilenameRom & "/AdbWinApi.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinUsbApi.dll", PathRomDestination & FilenameRom & "/AdbWinUsbApi.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/libwinpthread-1.dll", PathRomDestination & FilenameRom & "/libwinpthread-1.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/dmtracedump.exe", PathRomDestination & FilenameRom & "/dmtracedump.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/etc1tool.exe", PathRomDestination & FilenameRom & "/etc1tool.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/hprof-conv.exe", PathRomDestination & FilenameRom & "/hprof-conv.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/make_f2fs.exe", PathRomDestination & FilenameRom & "/make_f2fs.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.conf", PathRomDestination & FilenameRom & "/mke2fs.conf", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.exe", PathRomDestination & FilenameRom & "/mke2fs.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/source.properties", PathRomDestination & FilenameRom & "/source.properties", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/sqlite3.exe", PathRomDestination & FilenameRom & "/sqlite3.exe", overwrite:=True)
+            Try
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/adb.exe", PathRomDestination & FilenameRom & "/adb.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/fastboot.exe", PathRomDestination & FilenameRom & "/fastboot.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinApi.dll", PathRomDestination & FilenameRom & "/AdbWinApi.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinUsbApi.dll", PathRomDestination & FilenameRom & "/AdbWinUsbApi.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/libwinpthread-1.dll", PathRomDestination & FilenameRom & "/libwinpthread-1.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/dmtracedump.exe", PathRomDestination & FilenameRom & "/dmtracedump.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/etc1tool.exe", PathRomDestination & FilenameRom & "/etc1tool.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/hprof-conv.exe", PathRomDestination & FilenameRom & "/hprof-conv.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/make_f2fs.exe", PathRomDestination & FilenameRom & "/make_f2fs.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.conf", PathRomDestination & FilenameRom & "/mke2fs.conf", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.exe", PathRomDestination & FilenameRom & "/mke2fs.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/source.properties", PathRomDestination & FilenameRom & "/source.properties", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/sqlite3.exe", PathRomDestination & FilenameRom & "/sqlite3.exe", overwrite:=True)
+            Catch ex As Exception
+                MsgBox("Unable to copy adb and fastboot files into the rom folder: " & ex.Message)
+                FlashB.Enabled = True
+                FlashB.Text = "Flash Rom"
+                Main.Startloop()
+                Exit Sub
+            End Try
         End If
 
         ' The script is checked after the tools are copied, so a missing script still leaves those

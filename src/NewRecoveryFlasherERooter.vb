@@ -8,7 +8,7 @@ Public Class NewRecoveryFlasherERooter
     Private Sub SelectMagisk_Click(sender As Object, e As EventArgs) Handles SelectMagisk.Click
         MagiskFileDialog.DefaultExt = ".zip"
         MagiskFileDialog.Filter = "File Zip|*.zip"
-        MagiskFileDialog.ShowDialog()
+        If MagiskFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         ManualMagiskBoxPath.Text = MagiskFileDialog.FileName
     End Sub
 
@@ -97,14 +97,14 @@ Public Class NewRecoveryFlasherERooter
     Private Sub SelectTWRP_Click(sender As Object, e As EventArgs) Handles SelectTWRP.Click
         TWRPFileDialog.DefaultExt = ".img"
         TWRPFileDialog.Filter = "File Image|*.img"
-        TWRPFileDialog.ShowDialog()
+        If TWRPFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         ManualBoxPath.Text = TWRPFileDialog.FileName
     End Sub
 
     Private Sub SelectInstaller_Click(sender As Object, e As EventArgs) Handles SelectInstaller.Click
         TWRPFileDialog.DefaultExt = ".zip"
         TWRPFileDialog.Filter = "File Zip|*.zip"
-        TWRPFileDialog.ShowDialog()
+        If TWRPFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         InstallerBoxPath.Text = TWRPFileDialog.FileName
     End Sub
 
@@ -242,12 +242,21 @@ Public Class NewRecoveryFlasherERooter
         '------ MAGISK
         If RootBox.Checked = True Or OnlyRootCheck.Checked = True Then
             Dim downloader As New Downloader()
-            'Baselink for Magisk
-            Dim baselink As HttpWebRequest = WebRequest.Create("http://downloads.example/MAGISK/baselink.txt")
-            Dim response As HttpWebResponse = baselink.GetResponse()
-            Dim reader As New StreamReader(response.GetResponseStream())
-            Dim baselinks As String = reader.ReadToEnd()
-            response.Close()
+            'Baselink for Magisk, needed only to download one
+            Dim baselinks As String = ""
+            Try
+                Dim baselink As HttpWebRequest = WebRequest.Create("http://downloads.example/MAGISK/baselink.txt")
+                Dim response As HttpWebResponse = baselink.GetResponse()
+                Dim reader As New StreamReader(response.GetResponseStream())
+                baselinks = reader.ReadToEnd()
+                response.Close()
+            Catch
+                If ComboMagisk.SelectedItem <> "MANUAL MODE" Then
+                    MsgBox("Internet Connection Error")
+                    Main.Startloop()
+                    Exit Sub
+                End If
+            End Try
             'Using Manual Magisk?
             Dim fullpathformagisk As String
             Dim filenamemagisk As String
@@ -348,7 +357,7 @@ Public Class NewRecoveryFlasherERooter
                 End If
             End If
             'push magisk
-            batchfordownloadmagisk = rootafterboot1 & "adb -s " & fastbootserial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & fastbootserial & " push " & Chr(34) & fullpathformagisk & Chr(34) & " / & echo Flashing Magisk... & adb -s " & fastbootserial & " shell twrp install '/" & filenamemagisk & "' & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & fastbootserial & " reboot recovery"
+            batchfordownloadmagisk = rootafterboot1 & "adb -s " & fastbootserial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & fastbootserial & " push " & Chr(34) & fullpathformagisk & Chr(34) & " / & echo Flashing Magisk... & adb -s " & fastbootserial & " shell " & vir & "twrp install '/" & filenamemagisk & "'" & vir & " & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & fastbootserial & " reboot recovery"
         Else
             batchfordownloadmagisk = ""
         End If
@@ -572,7 +581,7 @@ Public Class NewRecoveryFlasherERooter
                     getareadestination = "/sdcard/"
                 End If
                 If DeleteZipBox.Checked = True Then
-                    deletezip = " & adb -s " & fastbootserial & " wait-for-recovery & adb -s " & fastbootserial & " shell rm -f " & Chr(39) & getareadestination & fullnameinstallertoflash & Chr(39)
+                    deletezip = " & adb -s " & fastbootserial & " wait-for-recovery & adb -s " & fastbootserial & " shell " & vir & "rm -f " & Chr(39) & getareadestination & fullnameinstallertoflash & Chr(39) & vir
                 Else
                     deletezip = ""
                 End If
@@ -583,7 +592,7 @@ Public Class NewRecoveryFlasherERooter
                     If BoxOnlyBootIt.Checked Then
                         batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & dofstartpath & vir & fullpath & vir & " & echo Waiting the TWRP boots..."
                     Else
-                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & dofstartpath & vir & fullpath & vir & " & echo Waiting the TWRP boots... & adb -s " & fastbootserial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & adb -s " & fastbootserial & " wait-for-recovery & echo Pushing TWRP .zip file... & adb -s " & fastbootserial & " push " & vir & fullpathinstaller & vir & " " & getareadestination & " & echo Flashing TWRP... at the end of the process your phone will be rebooted in TWRP & adb -s " & fastbootserial & " shell twrp install '" & getareadestination & fullnameinstallertoflash & "'" & deletezip & " & adb -s " & fastbootserial & " reboot recovery"
+                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & dofstartpath & vir & fullpath & vir & " & echo Waiting the TWRP boots... & adb -s " & fastbootserial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & adb -s " & fastbootserial & " wait-for-recovery & echo Pushing TWRP .zip file... & adb -s " & fastbootserial & " push " & vir & fullpathinstaller & vir & " " & getareadestination & " & echo Flashing TWRP... at the end of the process your phone will be rebooted in TWRP & adb -s " & fastbootserial & " shell " & vir & "twrp install '" & getareadestination & fullnameinstallertoflash & "'" & vir & deletezip & " & adb -s " & fastbootserial & " reboot recovery"
                     End If
                 End If
                 Shell(batchtowork & batchfordownloadmagisk & " & pause", AppWinStyle.NormalFocus, True)

@@ -89,6 +89,7 @@ Public Class RecoveryFlasherERooter
                 Dim vRespo As Net.HttpWebResponse = vquest.GetResponse()
                 Dim sr As StreamReader = New StreamReader(vRespo.GetResponseStream())
                 Dim newestversion As String = sr.ReadToEnd()
+                vRespo.Close()
 
                 Dim recoverylist() As String = File.ReadAllLines("Recoverys/list")
                 If recoverylist(0) = newestversion Then
@@ -130,7 +131,7 @@ Public Class RecoveryFlasherERooter
         Else
             ComboTWRPs.Enabled = True
             FlashButton.Text = "Flash"
-            If det = "Xiaomi Mi Mix 3" Then
+            If det = "Xiaomi Mi Mix 3" Or det = "Lenovo Z6 Pro" Or det = "Lenovo K10 Note-Z6 Youth" Then
                 RootBox.Enabled = False
                 BoxOnlyBootIt.Enabled = False
             Else
@@ -232,7 +233,7 @@ Public Class RecoveryFlasherERooter
 
         TWRPFileDialog.DefaultExt = ".img"
         TWRPFileDialog.Filter = "File Image|*.img"
-        TWRPFileDialog.ShowDialog()
+        If TWRPFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ManualBoxPath.Text = TWRPFileDialog.FileName
 
@@ -646,7 +647,7 @@ Public Class RecoveryFlasherERooter
 
         MagiskFileDialog.DefaultExt = ".zip"
         MagiskFileDialog.Filter = "File Zip|*.zip"
-        MagiskFileDialog.ShowDialog()
+        If MagiskFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ManualMagiskBoxPath.Text = MagiskFileDialog.FileName
 
@@ -699,6 +700,7 @@ Public Class RecoveryFlasherERooter
             Dim md5Respo As Net.HttpWebResponse = md5quest.GetResponse()
             Dim sr As StreamReader = New StreamReader(md5Respo.GetResponseStream())
             Dim md5text = sr.ReadToEnd()
+            md5Respo.Close()
 
             If md5text.Contains(hash) Then
                 reply = "yes"

@@ -81,7 +81,7 @@ Public Class ScreenRecorder
 
         test.EnableRaisingEvents = False
         test.StartInfo.FileName = "adb.exe"
-        test.StartInfo.Arguments = "shell screenrecord /sdcard/VideoRecorded_tool/" & VideoName & ".mp4"
+        test.StartInfo.Arguments = "-s " & Device & " shell screenrecord /sdcard/VideoRecorded_tool/" & VideoName & ".mp4"
         test.StartInfo.UseShellExecute = True
         test.StartInfo.CreateNoWindow = False
         test.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -95,7 +95,8 @@ Public Class ScreenRecorder
 
     Private Sub StopB_Click(sender As Object, e As EventArgs) Handles StopB.Click
         StopB.Enabled = False
-        test.Kill()
+        ' adb may have ended by itself already (the phone was unplugged).
+        If Not test.HasExited Then test.Kill()
         Timer1.Stop()
         Timer1.Enabled = False
         TimerLabel.Text = "0"

@@ -2,9 +2,8 @@ Imports System.ComponentModel
 
 Public Class ScreenShootsTaker
     Private Sub FolderChooser_Click(sender As Object, e As EventArgs) Handles FolderChooser.Click
-        ' Dialog's result is not checked, so the box always takes SelectedPath, even when the user
-        ' cancels.
-        FolderChooserDialog.ShowDialog()
+        ' A cancelled dialog leaves the box as it was.
+        If FolderChooserDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         DestPathBox.Text = FolderChooserDialog.SelectedPath
     End Sub
 
@@ -242,17 +241,20 @@ Public Class ScreenShootsTaker
             screen = DateFix()
 
             ' "&" runs the pull after screencap ends, whether or not screencap succeeded.
-            Shell("cmd.exe /cadb -s " + Device + " shell """ + "screencap -p /sdcard/Screenshots_tool/" + screen + ".png" + """" + " & adb -s " + Device + " pull /sdcard/Screenshots_tool/" + screen + ".png """ + DestPath + """", vbHide, True)
-            If RemoveBox.Checked Then
-                ' Runs only after the pull has returned, since Shell waits for it.
+            Shell("cmd.exe /cadb -s " + Device + " shell """ + "screencap -p /sdcard/Screenshots_tool/" + screen + ".png" + """" + " & adb -s " + Device + " pull /sdcard/Screenshots_tool/" + screen + ".png """ + DestPath + If(DestPath.EndsWith("\"), "\", "") + """", vbHide, True)
+            Dim pulled As Boolean = IO.File.Exists(IO.Path.Combine(DestPath, screen + ".png"))
+            If RemoveBox.Checked And pulled Then
+                ' Runs only after the pull has returned, since Shell waits for it, and only when the
+                ' copy is on the PC.
                 Shell("cmd.exe /cadb -s " + Device + " shell """ + "rm /sdcard/Screenshots_tool/" + screen + ".png" + """", vbHide, True)
             Else
             End If
             If OpenFolderBox.Checked Then
                 Shell("cmd.exe /cExplorer.exe " + """" + DestPath + """", vbHide, True)
-            Else
-                ' This path is built from the name, not checked on disk.
+            ElseIf pulled Then
                 MsgBox("Screenshot saved in " + IO.Path.Combine(DestPath, screen + ".png"))
+            Else
+                MsgBox("Error trying to import the screenshot, it is still on your device")
             End If
 
 

@@ -5,9 +5,8 @@
 Public Class XiaomiFastbootRomFlasher
 
     Private Sub DialogB_Click(sender As Object, e As EventArgs) Handles DialogB.Click
-        RomPathDialoger.ShowDialog()
-        ' The dialog result is not checked. On cancel SelectedPath keeps its last value, which is
-        ' empty the first time, and the empty path is caught when Flash is pressed.
+        ' A cancelled dialog leaves the box as it was.
+        If RomPathDialoger.ShowDialog() <> DialogResult.OK Then Exit Sub
         RomPath.Text = RomPathDialoger.SelectedPath
     End Sub
     '-----------------------------------------------------------------------------------------------------
@@ -187,21 +186,29 @@ Public Class XiaomiFastbootRomFlasher
             'everything is fine
         Else
             'we need to add some binaries
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/adb.exe", rompathver & "/adb.exe", overwrite:=True)
-            ' If any one of the thirteen tool files is missing, the whole set is copied from the
-            ' application folder with overwrite. CopyFile throws if a source file is absent there.
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/fastboot.exe", rompathver & "/fastboot.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinApi.dll", rompathver & "/AdbWinApi.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinUsbApi.dll", rompathver & "/AdbWinUsbApi.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/libwinpthread-1.dll", rompathver & "/libwinpthread-1.dll", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/dmtracedump.exe", rompathver & "/dmtracedump.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/etc1tool.exe", rompathver & "/etc1tool.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/hprof-conv.exe", rompathver & "/hprof-conv.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/make_f2fs.exe", rompathver & "/make_f2fs.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.conf", rompathver & "/mke2fs.conf", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.exe", rompathver & "/mke2fs.exe", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/source.properties", rompathver & "/source.properties", overwrite:=True)
-            My.Computer.FileSystem.CopyFile(Application.StartupPath & "/sqlite3.exe", rompathver & "/sqlite3.exe", overwrite:=True)
+            Try
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/adb.exe", rompathver & "/adb.exe", overwrite:=True)
+                ' If any one of the thirteen tool files is missing, the whole set is copied from the
+                ' application folder with overwrite. CopyFile throws if a source file is absent there.
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/fastboot.exe", rompathver & "/fastboot.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinApi.dll", rompathver & "/AdbWinApi.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/AdbWinUsbApi.dll", rompathver & "/AdbWinUsbApi.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/libwinpthread-1.dll", rompathver & "/libwinpthread-1.dll", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/dmtracedump.exe", rompathver & "/dmtracedump.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/etc1tool.exe", rompathver & "/etc1tool.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/hprof-conv.exe", rompathver & "/hprof-conv.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/make_f2fs.exe", rompathver & "/make_f2fs.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.conf", rompathver & "/mke2fs.conf", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/mke2fs.exe", rompathver & "/mke2fs.exe", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/source.properties", rompathver & "/source.properties", overwrite:=True)
+                My.Computer.FileSystem.CopyFile(Application.StartupPath & "/sqlite3.exe", rompathver & "/sqlite3.exe", overwrite:=True)
+            Catch ex As Exception
+                MsgBox("Unable to copy adb and fastboot files into the rom folder: " & ex.Message)
+                FlashB.Enabled = True
+                FlashB.Text = "Flash Rom"
+                Main.Startloop()
+                Exit Sub
+            End Try
         End If
         ' This check runs for every choice, including flash_all.bat picked through AllR, which
         ' skipped the existence checks above.

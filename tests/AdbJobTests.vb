@@ -41,6 +41,12 @@ Public Class AdbJobTests
                    debloater.DebloatB.PerformClick()
                    Assert.Equal({"com.keep"}, File.ReadAllLines(PhoneFile("packages")))
                    Assert.DoesNotContain("com.absent", PhoneLog())
+                   ' A list longer than one cmd.exe line takes.
+                   Dim many As String() = Enumerable.Range(1, 100).Select(Function(n) "com.example.bloatware.app" & n).ToArray()
+                   File.WriteAllLines(PhoneFile("packages"), many)
+                   Drop(debloater.DListT, Write(folder, "long.txt", "toolallinonedebloater" & vbLf & String.Join(vbLf, many)))
+                   debloater.DebloatB.PerformClick()
+                   Assert.Empty(File.ReadAllLines(PhoneFile("packages")))
                End Sub)
     End Sub
 

@@ -80,6 +80,13 @@ Public Class FileManagerTests
                    manager.DeleteToolStripMenuItem.PerformClick()
                    Assert.False(File.Exists(Sdcard("b.txt")))
                    Assert.Equal({"..", "Docs"}, manager.WindowView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   ' A folder pasted into the folder it is in, overwrite accepted: nothing happens, it stays.
+                   Pick(manager, "Docs")
+                   manager.CopyStripMenuItem.PerformClick()
+                   Pick(manager, "")
+                   Reply("YesB")
+                   manager.PastToolStripMenuItem2.PerformClick()
+                   Assert.True(File.Exists(Sdcard("Docs/b.txt")))
                End Sub)
     End Sub
 
@@ -108,6 +115,15 @@ Public Class FileManagerTests
                    Pick(manager, "..")
                    press(Keys.Delete)
                    Assert.True(File.Exists(Sdcard("docs/n.txt")))
+                   ' A folder cut and pasted into itself: the phone's mv fails, and that is said.
+                   Pick(manager, "..")
+                   Raise(manager.WindowView, "OnDoubleClick", EventArgs.Empty)
+                   Pick(manager, "docs")
+                   press(Keys.X Or Keys.Control)
+                   Raise(manager.WindowView, "OnDoubleClick", EventArgs.Empty)
+                   press(Keys.V Or Keys.Control)
+                   Assert.Equal("Got an error moving the file", Said.Last())
+                   Assert.True(File.Exists(Sdcard("docs/n.txt")))
                    ' A path typed into the emptied box.
                    manager.PathText.Text = ""
                    For Each typed As Char In "/sdcard/docs"
@@ -135,6 +151,11 @@ Public Class FileManagerTests
                    Reply("FolderB")
                    manager.ImportFromPcToolStripMenuItem.PerformClick()
                    Assert.True(File.Exists(Sdcard("album/one.jpg")))
+                   ' The folder chooser cancelled: nothing is pushed.
+                   Directory.Delete(Sdcard("album"), True)
+                   Reply("FolderB", "Cancel")
+                   manager.ImportFromPcToolStripMenuItem.PerformClick()
+                   Assert.False(Directory.Exists(Sdcard("album")))
                    Pick(manager, "")
                    Drop(manager.WindowView, Write(pc, "x.txt"), Write(pc, "y.txt"))
                    Assert.True(File.Exists(Sdcard("x.txt")) And File.Exists(Sdcard("y.txt")))

@@ -89,7 +89,7 @@ Public Class RecoveryTests
                    ' The files repository has no such zip: the download fails.
                    Reply("wait", "SkipButton")
                    flasher.FlashButton.PerformClick()
-                   Assert.Equal({"Downloader", "Error during the download, try again"}, Said)
+                   Assert.Equal({"Downloader", "Error"}, Said)
                    Assert.Empty(Installed())
                End Sub)
     End Sub
@@ -144,6 +144,18 @@ Public Class RecoveryTests
                    flasher.FlashButton.PerformClick()
                    flasher.FlashButton.PerformClick()
                    Assert.Equal(4, Installed().Length)
+                   ' The download server unreachable: a Magisk zip from the PC still roots.
+                   flasher.ComboMagisk.SelectedItem = "MANUAL MODE"
+                   Drop(flasher.ManualMagiskBoxPath, Write(pc, "own-magisk.zip", "own"))
+                   Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+                   Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+                   Try
+                       flasher.FlashButton.PerformClick()
+                   Finally
+                       Net.WebRequest.DefaultWebProxy = proxy
+                   End Try
+                   Assert.Equal("/own-magisk.zip", Installed().Last())
+                   Assert.True(Forms.Main.PollTimer.Enabled)
                End Sub)
     End Sub
 

@@ -25,6 +25,12 @@ Public Class ScreenJobTests
                    taker.ScreenShootandImportB.PerformClick()
                    Assert.Single(Directory.GetFiles(pc, "*.png"))
                    Assert.Empty(PhoneScreens())
+                   ' Into a folder that can't be written: the screenshot stays on the phone.
+                   taker.DestPathBox.Text = "/proc"
+                   taker.ScreenShootandImportB.PerformClick()
+                   Assert.Single(PhoneScreens())
+                   Assert.Equal("Error trying to import the screenshot, it is still on your device", Said.Last())
+                   taker.DestPathBox.Text = pc
                    ' The folder is kept in the settings for the next start.
                    taker.Close()
                    Global.TOOL_ALL_IN_ONE.My.MySettings.Default.Reload()
@@ -96,6 +102,13 @@ Public Class ScreenJobTests
                    Pump(1500)
                    Assert.Equal(size, New FileInfo(video).Length)
                    Assert.True(window.PollTimer.Enabled)
+                   Assert.Contains("adb -s " & Serial & " shell screenrecord /sdcard/VideoRecorded_tool/clip.mp4", PhoneLog())
+                   ' adb ends by itself (the phone unplugged), then Stop.
+                   recorder.StartB.PerformClick()
+                   Process.Start("pkill", "-f ""shell screenrecord""").WaitForExit()
+                   Pump(500)
+                   recorder.StopB.PerformClick()
+                   Assert.True(recorder.StartB.Enabled And window.PollTimer.Enabled)
                End Sub)
     End Sub
 End Class
