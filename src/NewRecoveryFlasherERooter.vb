@@ -186,7 +186,7 @@ Public Class NewRecoveryFlasherERooter
         Dim magisks As String = "nothing"
         Dim lines As String() = File.ReadAllLines("Recoverys/list")
         For i = 0 To lines.Length - 1
-            If lines(i).Contains(ComboMagisk.Text) Then
+            If lines(i).StartsWith(Replace(name.ToLower & "/", " ", "") & ComboMagisk.Text & "\") Then
                 magisks = Replace(lines(i), Replace(name.ToLower & "/", " ", ""), "")
                 magisks = Replace(magisks, ComboMagisk.Text & "\", "")
             End If

@@ -633,7 +633,7 @@ Public Class RecoveryFlasherERooter
 
         Dim list() As String = File.ReadAllLines("Recoverys/list")
         For i As Integer = 0 To list.Length - 1
-            If list(i).Contains(ComboMagisk.Text) = True Then
+            If list(i).StartsWith(Replace(name.ToLower & "/", " ", "") & ComboMagisk.Text & "\") = True Then
                 Magisknamefile = Replace(list(i), Replace(name.ToLower & "/", " ", ""), "")
                 Magisknamefile = Replace(Magisknamefile, ComboMagisk.Text & "\", "")
             End If

@@ -13,7 +13,7 @@ Public Class RecoveryTests
         Empty("Recoverys")
         ' The files repository's version, so the list is kept; its Magisk is not in the repository.
         Write("Recoverys", "list", "4" & vbLf & "pixel3a/TWRP 3.3.1\twrp-3.3.1-sargo.img" & vbLf & "pixel3axl/TWRP 3.3.1\twrp-3.3.1-bonito.img" & vbLf &
-              "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf & "magisk/Magisk v9.9\Magisk-v9.9.zip" & vbLf)
+              "oneplus8/TWRP 3.4\twrp-3.4-op8.img" & vbLf & "magisk/Magisk v9.9\Magisk-v9.9.zip" & vbLf & "magisk/Magisk v9.9.1\Magisk-v9.9.1.zip" & vbLf)
         Write("Recoverys/pixel3a", "twrp-3.3.1-sargo.img", "twrp image")
         Dim window As Main = StartMain(mode)
         window.RecoveryFlasherB.PerformClick()
@@ -91,6 +91,11 @@ Public Class RecoveryTests
                    flasher.FlashButton.PerformClick()
                    Assert.Equal({"Downloader", "Error"}, Said)
                    Assert.Empty(Installed())
+                   ' Once on the PC it is the one flashed, though a later version's name starts with its own.
+                   Write("Magisk", "Magisk-v9.9.zip", "magisk")
+                   flasher.MagiskMD5Checkbox.Checked = False
+                   flasher.FlashButton.PerformClick()
+                   Assert.Equal({"/Magisk-v9.9.zip"}, Installed())
                End Sub)
     End Sub
 
