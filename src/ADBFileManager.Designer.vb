@@ -37,7 +37,7 @@ Partial Class ADBFileManager
         Me.PathText = New System.Windows.Forms.TextBox()
         Me.ShowB = New System.Windows.Forms.Button()
         Me.MenuStripEmpty = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.PastToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PasteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImportFromPcToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CreateNewFolderToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.LabelGuide = New System.Windows.Forms.Label()
@@ -129,15 +129,15 @@ Partial Class ADBFileManager
         '
         'MenuStripEmpty
         '
-        Me.MenuStripEmpty.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PastToolStripMenuItem2, Me.ImportFromPcToolStripMenuItem, Me.CreateNewFolderToolStripMenuItem1})
+        Me.MenuStripEmpty.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PasteToolStripMenuItem, Me.ImportFromPcToolStripMenuItem, Me.CreateNewFolderToolStripMenuItem1})
         Me.MenuStripEmpty.Name = "ContextMenuStrip1"
         Me.MenuStripEmpty.Size = New System.Drawing.Size(166, 70)
         '
-        'PastToolStripMenuItem2
+        'PasteToolStripMenuItem
         '
-        Me.PastToolStripMenuItem2.Name = "PastToolStripMenuItem2"
-        Me.PastToolStripMenuItem2.Size = New System.Drawing.Size(165, 22)
-        Me.PastToolStripMenuItem2.Text = "paste"
+        Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
+        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(165, 22)
+        Me.PasteToolStripMenuItem.Text = "paste"
         '
         'ImportFromPcToolStripMenuItem
         '
@@ -195,7 +195,7 @@ Partial Class ADBFileManager
     Friend WithEvents CutToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents DeleteToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents MenuStripEmpty As ContextMenuStrip
-    Friend WithEvents PastToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ImportFromPcToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents CreateNewFolderToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents RenameToolStripMenuItem As ToolStripMenuItem

@@ -615,7 +615,7 @@ Public Class ADBFileManager
         tobechanged(2) = method
     End Sub
     'All Events of right click
-    Private Sub PastToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles PastToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
         PastItem()
     End Sub
     Private Sub PastItem()

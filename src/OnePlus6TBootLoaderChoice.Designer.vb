@@ -24,7 +24,7 @@ Partial Class OnePlus6TBootLoaderChoice
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(OnePlus6TBootLoaderChoice))
         Me.NormalUnlockB = New System.Windows.Forms.Button()
-        Me.BrandedlUnlockB = New System.Windows.Forms.Button()
+        Me.BrandedUnlockB = New System.Windows.Forms.Button()
         Me.LabelGuide = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
@@ -40,17 +40,17 @@ Partial Class OnePlus6TBootLoaderChoice
         Me.NormalUnlockB.Text = "I have a Normal Device"
         Me.NormalUnlockB.UseVisualStyleBackColor = True
         '
-        'BrandedlUnlockB
+        'BrandedUnlockB
         '
-        Me.BrandedlUnlockB.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BrandedlUnlockB.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.5!)
-        Me.BrandedlUnlockB.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.BrandedlUnlockB.Location = New System.Drawing.Point(8, 103)
-        Me.BrandedlUnlockB.Name = "BrandedlUnlockB"
-        Me.BrandedlUnlockB.Size = New System.Drawing.Size(164, 32)
-        Me.BrandedlUnlockB.TabIndex = 36
-        Me.BrandedlUnlockB.Text = "I have a Branded Device"
-        Me.BrandedlUnlockB.UseVisualStyleBackColor = True
+        Me.BrandedUnlockB.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BrandedUnlockB.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.5!)
+        Me.BrandedUnlockB.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.BrandedUnlockB.Location = New System.Drawing.Point(8, 103)
+        Me.BrandedUnlockB.Name = "BrandedUnlockB"
+        Me.BrandedUnlockB.Size = New System.Drawing.Size(164, 32)
+        Me.BrandedUnlockB.TabIndex = 36
+        Me.BrandedUnlockB.Text = "I have a Branded Device"
+        Me.BrandedUnlockB.UseVisualStyleBackColor = True
         '
         'LabelGuide
         '
@@ -69,7 +69,7 @@ Partial Class OnePlus6TBootLoaderChoice
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(346, 139)
         Me.Controls.Add(Me.NormalUnlockB)
-        Me.Controls.Add(Me.BrandedlUnlockB)
+        Me.Controls.Add(Me.BrandedUnlockB)
         Me.Controls.Add(Me.LabelGuide)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -83,6 +83,6 @@ Partial Class OnePlus6TBootLoaderChoice
     End Sub
 
     Friend WithEvents NormalUnlockB As Button
-    Friend WithEvents BrandedlUnlockB As Button
+    Friend WithEvents BrandedUnlockB As Button
     Friend WithEvents LabelGuide As Label
 End Class

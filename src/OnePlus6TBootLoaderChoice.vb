@@ -70,7 +70,7 @@ Public Class OnePlus6TBootLoaderChoice
         End If
     End Sub
 
-    Private Sub BrandedlUnlockB_Click(sender As Object, e As EventArgs) Handles BrandedlUnlockB.Click
+    Private Sub BrandedUnlockB_Click(sender As Object, e As EventArgs) Handles BrandedUnlockB.Click
         BrandedOnePlus6TBootLoaderUnlocker.Show()
         BrandedOnePlus6TBootLoaderUnlocker.BringToFront()
         Me.Close()

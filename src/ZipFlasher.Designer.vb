@@ -41,7 +41,7 @@ Partial Class ZipFlasher
         Me.Zip2T = New System.Windows.Forms.TextBox()
         Me.Dialog4B = New System.Windows.Forms.Button()
         Me.Zip4T = New System.Windows.Forms.TextBox()
-        Me.Dialod3B = New System.Windows.Forms.Button()
+        Me.Dialog3B = New System.Windows.Forms.Button()
         Me.Zip3T = New System.Windows.Forms.TextBox()
         Me.FlashB = New System.Windows.Forms.Button()
         Me.LabelGuide = New System.Windows.Forms.Label()
@@ -263,17 +263,17 @@ Partial Class ZipFlasher
         Me.Zip4T.Size = New System.Drawing.Size(275, 22)
         Me.Zip4T.TabIndex = 92
         '
-        'Dialod3B
+        'Dialog3B
         '
-        Me.Dialod3B.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Dialod3B.Enabled = False
-        Me.Dialod3B.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Dialod3B.Location = New System.Drawing.Point(335, 170)
-        Me.Dialod3B.Name = "Dialod3B"
-        Me.Dialod3B.Size = New System.Drawing.Size(31, 23)
-        Me.Dialod3B.TabIndex = 91
-        Me.Dialod3B.Text = "..."
-        Me.Dialod3B.UseVisualStyleBackColor = True
+        Me.Dialog3B.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Dialog3B.Enabled = False
+        Me.Dialog3B.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Dialog3B.Location = New System.Drawing.Point(335, 170)
+        Me.Dialog3B.Name = "Dialog3B"
+        Me.Dialog3B.Size = New System.Drawing.Size(31, 23)
+        Me.Dialog3B.TabIndex = 91
+        Me.Dialog3B.Text = "..."
+        Me.Dialog3B.UseVisualStyleBackColor = True
         '
         'Zip3T
         '
@@ -330,7 +330,7 @@ Partial Class ZipFlasher
         Me.Controls.Add(Me.Zip2T)
         Me.Controls.Add(Me.Dialog4B)
         Me.Controls.Add(Me.Zip4T)
-        Me.Controls.Add(Me.Dialod3B)
+        Me.Controls.Add(Me.Dialog3B)
         Me.Controls.Add(Me.Zip3T)
         Me.Controls.Add(Me.FlashB)
         Me.Controls.Add(Me.LabelGuide)
@@ -363,7 +363,7 @@ Partial Class ZipFlasher
     Friend WithEvents Zip2T As System.Windows.Forms.TextBox
     Friend WithEvents Dialog4B As System.Windows.Forms.Button
     Friend WithEvents Zip4T As System.Windows.Forms.TextBox
-    Friend WithEvents Dialod3B As System.Windows.Forms.Button
+    Friend WithEvents Dialog3B As System.Windows.Forms.Button
     Friend WithEvents Zip3T As System.Windows.Forms.TextBox
     Friend WithEvents FlashB As System.Windows.Forms.Button
     Friend WithEvents LabelGuide As System.Windows.Forms.Label

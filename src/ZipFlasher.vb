@@ -198,7 +198,7 @@ flash:
         End If
     End Sub
 
-    Private Sub Dialod3B_Click(sender As Object, e As EventArgs) Handles Dialod3B.Click
+    Private Sub Dialog3B_Click(sender As Object, e As EventArgs) Handles Dialog3B.Click
         FileDialoger.DefaultExt = ".zip"
         FileDialoger.Filter = "File Zip|*.zip"
         If FileDialoger.ShowDialog() = DialogResult.OK Then
@@ -245,11 +245,11 @@ flash:
     Private Sub Name3Box_CheckedChanged(sender As Object, e As EventArgs) Handles Name3Box.CheckedChanged
         If Name3Box.Checked = True Then
             Zip3T.Enabled = True
-            Dialod3B.Enabled = True
+            Dialog3B.Enabled = True
             Name4Box.Enabled = True
         Else
             Zip3T.Enabled = False
-            Dialod3B.Enabled = False
+            Dialog3B.Enabled = False
             Name4Box.Enabled = False
             Name4Box.Checked = False
             Name5Box.Checked = False

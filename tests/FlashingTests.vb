@@ -233,7 +233,7 @@ Public Class FlashingTests
                    Assert.True(File.Exists(PhoneFile("unlocked")))
                    File.Delete(PhoneFile("unlocked"))
                    window.OnePlus6TB.PerformClick()
-                   Forms.OnePlus6TBootLoaderChoice.BrandedlUnlockB.PerformClick()
+                   Forms.OnePlus6TBootLoaderChoice.BrandedUnlockB.PerformClick()
                    Dim unlocker As BrandedOnePlus6TBootLoaderUnlocker = Forms.BrandedOnePlus6TBootLoaderUnlocker
                    Drop(unlocker.TextBoxTokenPath, Write(pc, "unlock_token.BIN"), Write(pc, "token.txt"))
                    Assert.Equal({"Only .bin file allowed", "Only .bin file allowed"}, Said)

@@ -19,7 +19,7 @@ Public Class MissingPartsTests
         Ui.Run(Sub()
                    Dim window As Main = StartMain("fastboot")
                    window.OnePlus6TB.PerformClick()
-                   Forms.OnePlus6TBootLoaderChoice.BrandedlUnlockB.PerformClick()
+                   Forms.OnePlus6TBootLoaderChoice.BrandedUnlockB.PerformClick()
                    Dim unlocker = Forms.BrandedOnePlus6TBootLoaderUnlocker
                    unlocker.CheckUnlockCodeB.PerformClick()
                    Assert.Contains("fastboot -s " & Serial & " oem get_unlock_code", PhoneLog())
