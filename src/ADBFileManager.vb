@@ -624,13 +624,13 @@ Public Class ADBFileManager
         ' A selected file is no folder: the paste then goes into the current folder.
         Dim nnextpath As String = If(WindowView.SelectedItems.Count > 0 AndAlso WindowView.SelectedItems(0).ImageIndex <> 0, newpath, nextpath)
         ' A "delete" or "rename" left in slot 2 matches no branch and ends in the message below.
-        If (CDbl(tobechanged(1)) = 0 And tobechanged(2) = "cut") Then
+        If (tobechanged(1) = "0" And tobechanged(2) = "cut") Then
             MoveDir(tobechanged(0), nnextpath)
-        ElseIf (CDbl(tobechanged(1)) = 1 And tobechanged(2) = "cut") Then
+        ElseIf (tobechanged(1) = "1" And tobechanged(2) = "cut") Then
             MoveFile(tobechanged(0), nnextpath)
-        ElseIf (CDbl(tobechanged(1)) = 0 And tobechanged(2) = "copy") Then
+        ElseIf (tobechanged(1) = "0" And tobechanged(2) = "copy") Then
             CopyDir(tobechanged(0), nnextpath)
-        ElseIf (CDbl(tobechanged(1)) = 1 And tobechanged(2) = "copy") Then
+        ElseIf (tobechanged(1) = "1" And tobechanged(2) = "copy") Then
             CopyFile(tobechanged(0), nnextpath)
         Else
             MsgBox("No files to be copied")

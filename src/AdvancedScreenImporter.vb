@@ -50,7 +50,7 @@ Public Class AdvancedScreenImporter
         ' The ls command is quoted so the glob expands on the device, and its output goes to
         ' "screencheck" in the working directory. Shell waits for the command to finish, so the
         ' file is complete before it is read.
-        Shell("cmd.exe /c" + "adb -s " + state + " shell " + """" + "ls -d /sdcard/Screenshots_tool/*.png" + """" + ""+" > " + "screencheck", AppWinStyle.Hide, True)
+        Shell("cmd.exe /c" + "adb -s " + state + " shell " + """" + "ls -d /sdcard/Screenshots_tool/*.png" + """" + " > " + "screencheck", AppWinStyle.Hide, True)
         Dim lines() As String = System.IO.File.ReadAllLines("screencheck")
         Dim i As Integer
         For i = 0 To lines.Length - 1

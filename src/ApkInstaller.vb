@@ -154,11 +154,9 @@ Public Class ApkInstaller
             Exit Sub
         End If
 
-        Dim controlpid As Integer
-
         ' Wait is True, so the form blocks until the console closes; the trailing pause keeps the
         ' window open until a key is pressed.
-        controlpid = Shell(command & " & pause", AppWinStyle.NormalFocus, True) 'Command full command line send to cmd.exe and execute
+        Shell(command & " & pause", AppWinStyle.NormalFocus, True) 'Command full command line send to cmd.exe and execute
 
         Main.Startloop()
         Exit Sub

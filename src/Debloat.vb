@@ -81,7 +81,7 @@ Public Class Debloat
         Dim manager2, list As String
         manager2 = "cmd.exe /c@echo off"
         ' Waiting for cmd to exit ensures "unins" is fully written before it is read.
-        Shell("cmd.exe /cadb -s " & sNUM & ("" & " shell ""pm list packages | grep ''"" > unins"), AppWinStyle.Hide, True)
+        Shell("cmd.exe /cadb -s " & sNUM & " shell ""pm list packages | grep ''"" > unins", AppWinStyle.Hide, True)
         list = IO.File.ReadAllText("unins")
         For i = 1 To Packages.Length - 1
             ' Contains is a substring test, so an entry also passes when it is only part of an
@@ -92,7 +92,7 @@ Public Class Debloat
                     Shell(manager2, AppWinStyle.NormalFocus, True)
                     manager2 = "cmd.exe /c@echo off"
                 End If
-                manager2 = manager2 & " & echo " & "Uninstalling " & Packages(i) & "... & adb -s " & sNUM & ("" & " shell pm uninstall -k --user 0 " & Packages(i))
+                manager2 = manager2 & " & echo " & "Uninstalling " & Packages(i) & "... & adb -s " & sNUM & " shell pm uninstall -k --user 0 " & Packages(i)
             End If
         Next
         Shell(manager2 & " & pause", AppWinStyle.NormalFocus, True)

@@ -403,8 +403,7 @@ jump:
         ' Not awaited, so the code below runs while flashing is still in progress.
         Process.Start(flashInfo)
 
-        ' VB converts the string "true" to True.
-        FlashB.Enabled = "true"
+        FlashB.Enabled = True
         FlashB.Text = "Flash Rom"
         Main.Startloop()
 

@@ -334,8 +334,7 @@ Public Class GoogleFastbootRomFlasher
         ' This waits (True, -1) for the unlock command to finish before the flash script starts.
         ' It runs only when the model string matches exactly.
         If Devicetype = "Pixel 2XL" Then
-            Dim basefastunlock As String = "cmd.exe /cfastboot flashing unlock_critical"
-            Shell(basefastunlock, AppWinStyle.NormalFocus, True, -1)
+            Shell("cmd.exe /cfastboot flashing unlock_critical", AppWinStyle.NormalFocus, True, -1)
         Else
 
         End If
@@ -343,9 +342,8 @@ Public Class GoogleFastbootRomFlasher
         ' cmd /c runs title, echo off, cd and then the script in one shell. The quotes keep paths
         ' with spaces intact. Wait is False, so the button comes back while the script is still
         ' flashing.
-        Dim basefast11 As String = "cmd.exe /ctitle Google Fastboot Rom Flasher & @echo off && cd " & Chr(34) & PathRomDestination & FilenameRom & "\" & Chr(34) & " && " & Scriptname
-        Shell(basefast11, AppWinStyle.NormalFocus, False, -1)
-        FlashB.Enabled = "true"
+        Shell("cmd.exe /ctitle Google Fastboot Rom Flasher & @echo off && cd " & Chr(34) & PathRomDestination & FilenameRom & "\" & Chr(34) & " && " & Scriptname, AppWinStyle.NormalFocus, False, -1)
+        FlashB.Enabled = True
         FlashB.Text = "Flash Rom"
         Main.Startloop()
     End Sub

@@ -157,8 +157,7 @@ Public Class NewRecoveryFlasherERooter
 
     Dim vir As String = Chr(34)
     Private Function PathFinder(ByVal device As String) As String
-        Dim filepath As String = "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
-        Return filepath
+        Return "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
     End Function
 
     Private Function TWRPNameFinder(ByVal device As String) As String
@@ -609,7 +608,7 @@ Public Class NewRecoveryFlasherERooter
         Dim input As FileStream = File.OpenRead(fullpath)
         input.Position = 0
         HashMD5 = MD5Maker.ComputeHash(input)
-        Dim Returnvar As Object = PrintByteArray(HashMD5)
+        Dim hash As String = PrintByteArray(HashMD5)
         input.Close()
         Try
             Dim reqgetmd5 As HttpWebRequest = WebRequest.Create(baselinkformd5 & recovery & ".md5")
@@ -617,7 +616,7 @@ Public Class NewRecoveryFlasherERooter
             Dim streamreaderforgetmd5 As New StreamReader(responseforgetmd5.GetResponseStream())
             Dim getmd5 As String = streamreaderforgetmd5.ReadToEnd()
             responseforgetmd5.Close()
-            If getmd5.Contains(CType(Returnvar, String)) Then
+            If getmd5.Contains(hash) Then
                 md5answer = "yes"
             Else
                 If getmd5 = "" Then

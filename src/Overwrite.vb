@@ -11,8 +11,8 @@ Public Class Overwrite
         Me.Close()
     End Sub
 
-    Public Function ReturnValue() As String
-        ' Boolean converts to "True" or "False"; closing the form without a button leaves "False".
+    Public Function ReturnValue() As Boolean
+        ' Closing the form without a button leaves False.
         Return choice
     End Function
 

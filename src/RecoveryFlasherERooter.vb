@@ -271,7 +271,6 @@ Public Class RecoveryFlasherERooter
 
         Dim FirstCommand As String = ""
         Dim strng_1 As String = ""
-        Dim pathrecovery As String = ""
         Dim rcvr As String = ""
         Dim OnlyUnlocked As String = ""
 
@@ -606,8 +605,7 @@ Public Class RecoveryFlasherERooter
 
     Private Function PathFinder(ByVal device As String) As String
 
-        Dim pathrecovery As String = "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
-        Return pathrecovery
+        Return "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
 
     End Function
 

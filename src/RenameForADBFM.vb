@@ -8,8 +8,8 @@ Public Class RenameForADBFM
     ''' <summary>
     ''' Call before showing, since the old name reaches the text box only at Load.
     ''' </summary>
-    Public Sub LoadProp(oldnamesa As Object)
-        oldnames = CStr(oldnamesa)
+    Public Sub LoadProp(name As String)
+        oldnames = name
     End Sub
 
     Function ReturnName() As String

@@ -27,7 +27,6 @@ Public Class XiaomiFastbootRomFlasher
         ' existing ones do.
         FlashB.Enabled = False
         FlashB.Text = "Flashing..."
-        Dim pp As String
         If RomPath.Text = "" Then
             MsgBox("Error, chose a rom")
             FlashB.Enabled = True
@@ -222,8 +221,7 @@ Public Class XiaomiFastbootRomFlasher
             Exit Sub
         End If
         '6. Running the flash_all.bat script
-        pp = "/ctitle Xiaomi Fastboot Rom Flasher & @echo off && " & flashallver
-        Dim flashInfo As New ProcessStartInfo("cmd.exe", pp)
+        Dim flashInfo As New ProcessStartInfo("cmd.exe", "/ctitle Xiaomi Fastboot Rom Flasher & @echo off && " & flashallver)
         ' The script name is bare, so it resolves against this folder, and so do the tools copied
         ' into it.
         flashInfo.WorkingDirectory = rompathver
@@ -231,7 +229,7 @@ Public Class XiaomiFastbootRomFlasher
         ' Process.Start does not wait, so the button is restored and Main.Startloop resumes while
         ' the script is still flashing.
         Process.Start(flashInfo)
-        FlashB.Enabled = "true"
+        FlashB.Enabled = True
         FlashB.Text = "Flash Rom"
         Main.Startloop()
     End Sub

@@ -9,7 +9,7 @@ Public Class ZipExtractor
     Dim retval As String = "error"
 
     Public Function ReturnValues() As String
-        Return (retval)
+        Return retval
     End Function
 
     ''' <summary>
