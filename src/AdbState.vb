@@ -5,7 +5,7 @@ Public Class AdbState
         state = "error statecheck"
         ' The serial is pasted into a cmd.exe line, so ids with shell metacharacters or line
         ' breaks are refused.
-        If id IsNot Nothing AndAlso id.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, """"c, "%"c, "("c, ")"c, ChrW(13), ChrW(10)}) >= 0 Then
+        If id IsNot Nothing AndAlso id.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, """"c, "%"c, "("c, ")"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
             Check = "error"
             Exit Function
         End If

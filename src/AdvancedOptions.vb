@@ -3,7 +3,7 @@ Public Class AdvancedOptions
     ''' Holds a double-quote character, used to wrap file paths in the shell commands so a path with
     ''' spaces reaches fastboot or adb as one argument.
     ''' </summary>
-    Private vir As String = Chr(34)
+    Private vir As String = ControlChars.Quote
 
     Private Sub FreeAdbTerminal_Click(sender As Object, e As EventArgs) Handles FreeAdbTerminal.Click
         ' "/k" keeps the console open for typing commands after the title and clear-screen steps.

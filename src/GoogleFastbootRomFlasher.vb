@@ -342,7 +342,7 @@ Public Class GoogleFastbootRomFlasher
         ' cmd /c runs title, echo off, cd and then the script in one shell. The quotes keep paths
         ' with spaces intact. Wait is False, so the button comes back while the script is still
         ' flashing.
-        Shell("cmd.exe /ctitle Google Fastboot Rom Flasher & @echo off && cd " & Chr(34) & PathRomDestination & FilenameRom & "\" & Chr(34) & " && " & Scriptname, AppWinStyle.NormalFocus, False, -1)
+        Shell("cmd.exe /ctitle Google Fastboot Rom Flasher & @echo off && cd " & ControlChars.Quote & PathRomDestination & FilenameRom & "\" & ControlChars.Quote & " && " & Scriptname, AppWinStyle.NormalFocus, False, -1)
         FlashB.Enabled = True
         FlashB.Text = "Flash Rom"
         Main.Startloop()

@@ -61,14 +61,14 @@ Public Class Main
     ''' </summary>
     Private Sub RefreshDevices()
         Dim rows As New List(Of String())
-        For Each line As String In RunTool("adb", "devices").Split(ChrW(10))
-            Dim words() As String = line.Trim().Split(ChrW(9))
+        For Each line As String In RunTool("adb", "devices").Split(ControlChars.Lf)
+            Dim words() As String = line.Trim().Split(ControlChars.Tab)
             If words.Length = 2 Then
                 rows.Add({words(0), If(words(1) = "sideload", "sideload", "adb " & words(1))})
             End If
         Next
-        For Each line As String In RunTool("fastboot", "devices").Split(ChrW(10))
-            Dim words() As String = line.Trim().Split(ChrW(9))
+        For Each line As String In RunTool("fastboot", "devices").Split(ControlChars.Lf)
+            Dim words() As String = line.Trim().Split(ControlChars.Tab)
             If words.Length = 2 Then
                 rows.Add({words(0), "fastboot"})
             End If
@@ -105,8 +105,8 @@ Public Class Main
             ' The phone is asked in the mode it is in now: a tool may have rebooted it while the poll is paused.
             ' fastboot -s waits for a phone that is not in the bootloader, so it is asked only for a listed one.
             Dim product As String = RunTool("adb", "-s " & row.Text & " shell getprop ro.product.device").Trim()
-            If product = "" AndAlso RunTool("fastboot", "devices").Contains(row.Text & ChrW(9)) Then
-                For Each line As String In RunTool("fastboot", "-s " & row.Text & " getvar product").Split(ChrW(10))
+            If product = "" AndAlso RunTool("fastboot", "devices").Contains(row.Text & ControlChars.Tab) Then
+                For Each line As String In RunTool("fastboot", "-s " & row.Text & " getvar product").Split(ControlChars.Lf)
                     If line.StartsWith("product:") Then
                         product = Mid(line, 9).Trim()
                     End If

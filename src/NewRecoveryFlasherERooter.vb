@@ -155,7 +155,7 @@ Public Class NewRecoveryFlasherERooter
         Return [String].ToLower
     End Function
 
-    Dim vir As String = Chr(34)
+    Dim vir As String = ControlChars.Quote
     Private Function PathFinder(ByVal device As String) As String
         Return "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
     End Function
@@ -356,7 +356,7 @@ Public Class NewRecoveryFlasherERooter
                 End If
             End If
             'push magisk
-            batchfordownloadmagisk = rootafterboot1 & "adb -s " & fastbootserial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & fastbootserial & " push " & Chr(34) & fullpathformagisk & Chr(34) & " / & echo Flashing Magisk... & adb -s " & fastbootserial & " shell " & vir & "twrp install '/" & filenamemagisk & "'" & vir & " & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & fastbootserial & " reboot recovery"
+            batchfordownloadmagisk = rootafterboot1 & "adb -s " & fastbootserial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & fastbootserial & " push " & vir & fullpathformagisk & vir & " / & echo Flashing Magisk... & adb -s " & fastbootserial & " shell " & vir & "twrp install '/" & filenamemagisk & "'" & vir & " & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & fastbootserial & " reboot recovery"
         Else
             batchfordownloadmagisk = ""
         End If

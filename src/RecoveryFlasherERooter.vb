@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class RecoveryFlasherERooter
-    Dim vir As String = ChrW(34)
+    Dim vir As String = ControlChars.Quote
     Private WithEvents listdownloader As New Net.WebClient
 
     Private Sub RecoveryFlasherERooter_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -98,7 +98,7 @@ Public Class ZipFlasher
         End If
 flash:
         ' The serial is quoted so cmd.exe passes it to adb as a single argument.
-        selected = Chr(34) & selected & Chr(34)
+        selected = ControlChars.Quote & selected & ControlChars.Quote
         ' Steps are joined with "&", which makes cmd.exe run each command even when the one before
         ' it failed. A failed push is still followed by its install and delete.
         bat1 = "cmd.exe /ctitle Zip Flasher & @echo off "
@@ -123,7 +123,7 @@ flash:
         End If
         ' Push targets the folder, so the file keeps its local name on the phone. DevicePath must
         ' rebuild that same name for install and rm.
-        bat1 += "& echo Pushing First Zip... & adb -s " & selected & " push " & Chr(34) & Zip1T.Text & Chr(34) & " " & mainmemory & " & echo Flashing First Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip1T.Text) & " & echo First Zip Flashed "
+        bat1 += "& echo Pushing First Zip... & adb -s " & selected & " push " & ControlChars.Quote & Zip1T.Text & ControlChars.Quote & " " & mainmemory & " & echo Flashing First Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip1T.Text) & " & echo First Zip Flashed "
         ' The delete is queued right after each install, so each package is removed before the
         ' next one is pushed.
         If DeleteFilesBox.Checked = True Then
@@ -131,7 +131,7 @@ flash:
         End If
         'second
         If Name2Box.Checked = True Then
-            bat1 += "& echo Pushing Second Zip... & adb -s " & selected & " push " & Chr(34) & Zip2T.Text & Chr(34) & " " & mainmemory & " & echo Flashing Second Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip2T.Text) & " & echo Second Zip Flashed "
+            bat1 += "& echo Pushing Second Zip... & adb -s " & selected & " push " & ControlChars.Quote & Zip2T.Text & ControlChars.Quote & " " & mainmemory & " & echo Flashing Second Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip2T.Text) & " & echo Second Zip Flashed "
             If DeleteFilesBox.Checked = True Then
                 bat1 += "& echo Deleting Second Zip... & adb -s " & selected & " shell rm -f " & DevicePath(mainmemory, Zip2T.Text) & " "
             End If
@@ -139,7 +139,7 @@ flash:
         End If
         'third
         If Name3Box.Checked = True Then
-            bat1 += "& echo Pushing Third Zip... & adb -s " & selected & " push " & Chr(34) & Zip3T.Text & Chr(34) & " " & mainmemory & " & echo Flashing Third Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip3T.Text) & " & echo Third Zip Flashed "
+            bat1 += "& echo Pushing Third Zip... & adb -s " & selected & " push " & ControlChars.Quote & Zip3T.Text & ControlChars.Quote & " " & mainmemory & " & echo Flashing Third Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip3T.Text) & " & echo Third Zip Flashed "
             If DeleteFilesBox.Checked = True Then
                 bat1 += "& echo Deleting Third Zip... & adb -s " & selected & " shell rm -f " & DevicePath(mainmemory, Zip3T.Text) & " "
             End If
@@ -147,7 +147,7 @@ flash:
         End If
         'fourth
         If Name4Box.Checked = True Then
-            bat1 += "& echo Pushing Fourth Zip... & adb -s " & selected & " push " & Chr(34) & Zip4T.Text & Chr(34) & " " & mainmemory & " & echo Flashing Fourth Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip4T.Text) & " & echo Fourth Zip Flashed "
+            bat1 += "& echo Pushing Fourth Zip... & adb -s " & selected & " push " & ControlChars.Quote & Zip4T.Text & ControlChars.Quote & " " & mainmemory & " & echo Flashing Fourth Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip4T.Text) & " & echo Fourth Zip Flashed "
             If DeleteFilesBox.Checked = True Then
                 bat1 += "& echo Deleting Fourth Zip... & adb -s " & selected & " shell rm -f " & DevicePath(mainmemory, Zip4T.Text) & " "
             End If
@@ -156,7 +156,7 @@ flash:
 
         'fifth
         If Name5Box.Checked = True Then
-            bat1 += "& echo Pushing Fifth Zip... & adb -s " & selected & " push " & Chr(34) & Zip5T.Text & Chr(34) & " " & mainmemory & " & echo Flashing Fifth Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip5T.Text) & " & echo Fifth Zip Flashed "
+            bat1 += "& echo Pushing Fifth Zip... & adb -s " & selected & " push " & ControlChars.Quote & Zip5T.Text & ControlChars.Quote & " " & mainmemory & " & echo Flashing Fifth Zip... & adb -s " & selected & " shell twrp install " & DevicePath(mainmemory, Zip5T.Text) & " & echo Fifth Zip Flashed "
             If DeleteFilesBox.Checked = True Then
                 bat1 += "& echo Deleting Fifth Zip... & adb -s " & selected & " shell rm -f " & DevicePath(mainmemory, Zip5T.Text) & " "
             End If
@@ -179,7 +179,7 @@ flash:
         ' result is "'/sdcard/it'\''s.zip'" in double quotes. Only the file name is kept, which
         ' matches where push put the file.
         Dim remote As String = folder & System.IO.Path.GetFileName(localFile)
-        Return Chr(34) & "'" & remote.Replace("'", "'\''") & "'" & Chr(34)
+        Return ControlChars.Quote & "'" & remote.Replace("'", "'\''") & "'" & ControlChars.Quote
     End Function
 
     Private Sub Dialog1B_Click(sender As Object, e As EventArgs) Handles Dialog1B.Click
