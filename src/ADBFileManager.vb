@@ -1,7 +1,7 @@
 Public Class ADBFileManager
     Private nextpath As String = "" 'Path to next open
     Private newpath As String = "" 'Current path
-    Private s As Integer = 0
+    Private selectedIndex As Integer = 0
     Private selected As Boolean = False 'Item is selected from file view
     Private tobechanged(3) As String 'Selected item from fileview
     Private emptyspace As Boolean = True 'File view is empty or not
@@ -125,35 +125,35 @@ Public Class ADBFileManager
             MsgBox("Unable to find checkdir")
             Return
         End If
-        Dim lines2checkdir() As String = IO.File.ReadAllLines("checkdir")
-        Dim nq As Integer = lines2checkdir.Length - 1
+        Dim lines() As String = IO.File.ReadAllLines("checkdir")
+        Dim nq As Integer = lines.Length - 1
         For q As Integer = 0 To nq
             Dim filename As String = ""
             Dim filetype As Integer = 1 '1 is File 2 is Folder
             Dim filesize As Double = Nothing
             'Solve 1 problem
-            If lines2checkdir(q).Contains("Permission denied") Or lines2checkdir(q).Contains("No such file or directory") Then
+            If lines(q).Contains("Permission denied") Or lines(q).Contains("No such file or directory") Then
                 ' Unreadable entries are still listed, as files, with the ls prefix and error text
                 ' stripped off the name.
-                filename = lines2checkdir(q).Replace("ls: //", "").Replace(": Permission denied", "").Replace(": No such file or directory", "")
+                filename = lines(q).Replace("ls: //", "").Replace(": Permission denied", "").Replace(": No such file or directory", "")
                 filetype = 1
             Else
-                If lines2checkdir(q).Replace(" ", "") = "" Or lines2checkdir(q).StartsWith("total ") Then
+                If lines(q).Replace(" ", "") = "" Or lines(q).StartsWith("total ") Then
                     Continue For
                 End If
                 'Solve 2 problem
-                Dim l As Integer = lines2checkdir(q).Length - 1
+                Dim l As Integer = lines(q).Length - 1
                 For y As Integer = 0 To l
                     ' Runs of spaces are collapsed until none remain so a single-space split puts
                     ' the ls -l columns at fixed positions.
-                    If lines2checkdir(q).Contains("  ") Then
-                        lines2checkdir(q) = lines2checkdir(q).Replace("  ", " ")
+                    If lines(q).Contains("  ") Then
+                        lines(q) = lines(q).Replace("  ", " ")
                     Else
                         Exit For
                     End If
                 Next
 
-                Dim Files() As String = Split(lines2checkdir(q), " ")
+                Dim Files() As String = Split(lines(q), " ")
                 If Strings.Left(Files(0), 1) = "d" Then
                     filetype = 2 ' means folder
                 Else
@@ -173,17 +173,17 @@ Public Class ADBFileManager
                     End If
                 Next
             End If
-            Dim add2listview As New ListViewItem
-            add2listview.Name = filename
-            add2listview.Text = filename
+            Dim item As New ListViewItem
+            item.Name = filename
+            item.Text = filename
             If filetype = 1 Then
-                add2listview.ToolTipText = "Name: " & filename & vbNewLine & "Size: " & BytesToHigh(filesize)
+                item.ToolTipText = "Name: " & filename & vbNewLine & "Size: " & BytesToHigh(filesize)
             Else
-                add2listview.ToolTipText = "Name: " & filename
+                item.ToolTipText = "Name: " & filename
             End If
 
-            add2listview.ImageIndex = ImageList.Images.Count - filetype
-            WindowView.Items.Add(add2listview)
+            item.ImageIndex = ImageList.Images.Count - filetype
+            WindowView.Items.Add(item)
         Next
 
         WindowView.ContextMenuStrip = MenuStripEmpty
@@ -232,7 +232,7 @@ Public Class ADBFileManager
         OpenFolder()
     End Sub
     Private Sub OpenFolder()
-        If WindowView.Items(s).ImageIndex = 0 Then
+        If WindowView.Items(selectedIndex).ImageIndex = 0 Then
             PathText.Text = nextpath
             ShowB.PerformClick()
         Else
@@ -261,7 +261,7 @@ Public Class ADBFileManager
         End If
         ' OpenFolder opens the item from the last selection event, not necessarily the one under
         ' the cursor.
-        s = e.ItemIndex
+        selectedIndex = e.ItemIndex
     End Sub
 
     Private Sub CopyFile(apath As String, apath2 As String)
@@ -516,9 +516,9 @@ Public Class ADBFileManager
             MsgBox("No device Found")
             Return False
         ElseIf status = "fexist" Or status = "dexist" Then
-            Dim mesage As New Overwrite
-            mesage.ShowDialog()
-            Dim value As Boolean = mesage.ReturnValue
+            Dim question As New Overwrite
+            question.ShowDialog()
+            Dim value As Boolean = question.ReturnValue
             If value = True Then
                 ' The existing destination is removed before the copy or move runs, unless it is the
                 ' item itself; declining leaves both untouched.
@@ -622,24 +622,24 @@ Public Class ADBFileManager
         ' Taken before the call because the refresh inside the operation reloads the view and
         ' changes nextpath.
         ' A selected file is no folder: the paste then goes into the current folder.
-        Dim nnextpath As String = If(WindowView.SelectedItems.Count > 0 AndAlso WindowView.SelectedItems(0).ImageIndex <> 0, newpath, nextpath)
+        Dim destination As String = If(WindowView.SelectedItems.Count > 0 AndAlso WindowView.SelectedItems(0).ImageIndex <> 0, newpath, nextpath)
         ' A "delete" or "rename" left in slot 2 matches no branch and ends in the message below.
         If (tobechanged(1) = "0" And tobechanged(2) = "cut") Then
-            MoveDir(tobechanged(0), nnextpath)
+            MoveDir(tobechanged(0), destination)
         ElseIf (tobechanged(1) = "1" And tobechanged(2) = "cut") Then
-            MoveFile(tobechanged(0), nnextpath)
+            MoveFile(tobechanged(0), destination)
         ElseIf (tobechanged(1) = "0" And tobechanged(2) = "copy") Then
-            CopyDir(tobechanged(0), nnextpath)
+            CopyDir(tobechanged(0), destination)
         ElseIf (tobechanged(1) = "1" And tobechanged(2) = "copy") Then
-            CopyFile(tobechanged(0), nnextpath)
+            CopyFile(tobechanged(0), destination)
         Else
             MsgBox("No files to be copied")
         End If
     End Sub
     Private Sub CreateNewFolderToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CreateNewFolderToolStripMenuItem1.Click
-        Dim CF As New CFolder
-        CF.ShowDialog()
-        Dim folder As String = CF.ReturnValue
+        Dim folderDialog As New CFolder
+        folderDialog.ShowDialog()
+        Dim folder As String = folderDialog.ReturnValue
         ' A name with "/" is rejected so the folder is created directly inside the current one.
         If folder = "" Or folder.Contains("/") Then
             MsgBox("Error in the new name file")
@@ -659,16 +659,16 @@ Public Class ADBFileManager
         'Push
         Dim pcpath As String = ""
         Dim phonepath = nextpath
-        Dim Ob As New FileOrFolder
-        Ob.ShowDialog()
-        Dim TFOF As String = Ob.ReturnValue
+        Dim chooser As New FileOrFolder
+        chooser.ShowDialog()
+        Dim choice As String = chooser.ReturnValue
         ' An empty value means the chooser was closed without a choice.
-        If TFOF = "" Then
+        If choice = "" Then
             Return
-        ElseIf TFOF = "folder" Then
+        ElseIf choice = "folder" Then
             If FolderBrowserDialog.ShowDialog() <> DialogResult.OK Then Return
             pcpath = FolderBrowserDialog.SelectedPath
-        ElseIf TFOF = "file" Then
+        ElseIf choice = "file" Then
             If OpenFileDialog.ShowDialog() <> DialogResult.OK Then Return
             pcpath = OpenFileDialog.FileName
         Else
@@ -737,10 +737,10 @@ Public Class ADBFileManager
     End Sub
     Private Sub WindowView_DragDrop(sender As Object, e As DragEventArgs) Handles WindowView.DragDrop
         ' Taken before the loop because each PushFile refreshes the view, which resets nextpath.
-        Dim nextpathx As String = nextpath
+        Dim destination As String = nextpath
         Dim paths() As String = e.Data.GetData(DataFormats.FileDrop)
         For Each path As String In paths
-            PushFile(nextpathx, path)
+            PushFile(destination, path)
         Next
     End Sub
 End Class

@@ -1,7 +1,7 @@
 Public Class AdbState
     Function Check(ByVal id As String) As String
         Dim state As String
-        Dim temp As String()
+        Dim lines As String()
         state = "error statecheck"
         ' The serial is pasted into a cmd.exe line, so ids with shell metacharacters or line
         ' breaks are refused.
@@ -15,7 +15,7 @@ Public Class AdbState
             Check = "error"
             Exit Function
         End If
-        temp = IO.File.ReadAllLines("adbcheck")
+        lines = IO.File.ReadAllLines("adbcheck")
         Try
             My.Computer.FileSystem.DeleteFile("adbcheck")
         Catch
@@ -23,16 +23,16 @@ Public Class AdbState
         ' Each line overwrites state, so the last line decides; with no lines, "error statecheck"
         ' is returned. A phone back online reads as Main.ReadDeviceInfo(2) gives it, "adb device" or
         ' "adb recovery", which the callers compare.
-        For index = 0 To temp.Length - 1
-            If temp(index).Contains("device") Then
+        For index = 0 To lines.Length - 1
+            If lines(index).Contains("device") Then
                 state = "adb device"
-            ElseIf temp(index).Contains("recovery") Then
+            ElseIf lines(index).Contains("recovery") Then
                 state = "adb recovery"
-            ElseIf temp(index).Contains("offline") Then
+            ElseIf lines(index).Contains("offline") Then
                 state = "offline"
-            ElseIf temp(index).Contains("unauthorized") Then
+            ElseIf lines(index).Contains("unauthorized") Then
                 state = "unauthorized"
-            ElseIf temp(index).Contains("sideload") Then
+            ElseIf lines(index).Contains("sideload") Then
                 state = "sideload"
             Else
                 state = "error statecheck"

@@ -3,7 +3,7 @@ Public Class AdvancedOptions
     ''' Holds a double-quote character, used to wrap file paths in the shell commands so a path with
     ''' spaces reaches fastboot or adb as one argument.
     ''' </summary>
-    Private vir As String = ControlChars.Quote
+    Private quote As String = ControlChars.Quote
 
     Private Sub FreeAdbTerminal_Click(sender As Object, e As EventArgs) Handles FreeAdbTerminal.Click
         ' "/k" keeps the console open for typing commands after the title and clear-screen steps.
@@ -71,16 +71,16 @@ Public Class AdvancedOptions
 
         ' Gives the selected serial, or one of the markers "nodevice", "nodevicef" or "Error"; any
         ' other value is used as the serial for "-s".
-        Dim check As String = Main.ReadDeviceInfo(1)
-        If check = "nodevice" Then
+        Dim serial As String = Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
             Return
-        ElseIf check = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
             Return
-        ElseIf check = "Error" Then
+        ElseIf serial = "Error" Then
             MsgBox("Error")
             Main.Startloop()
             Return
@@ -91,19 +91,19 @@ Public Class AdvancedOptions
             ' An offline or unauthorized state is checked again for this serial, and the result
             ' replaces the state.
             If state = "adb offline" Or state = "adb unauthorized" Then
-                Dim adst As New AdbState
-                state = adst.Check(check)
+                Dim stateCheck As New AdbState
+                state = stateCheck.Check(serial)
             End If
 
             ' In adb or recovery mode the user is offered a reboot to fastboot; the flash goes
             ' ahead only after "yes".
             If state = "adb device" Or state = "adb recovery" Then
 
-                Dim flr As New FastbootRebooter
+                Dim rebooter As New FastbootRebooter
 
-                flr.ValueAssign(check)
-                flr.ShowDialog()
-                Dim reboot As String = flr.Chooser
+                rebooter.ValueAssign(serial)
+                rebooter.ShowDialog()
+                Dim reboot As String = rebooter.Chooser
 
                 If reboot = "yes" Then
                 ElseIf reboot = "no" Then
@@ -123,11 +123,11 @@ Public Class AdvancedOptions
                 Return
             End If
 
-            Dim par As String = PartNameBox.Text
-            Dim pathf As String = FilePathBox.Text
+            Dim partition As String = PartNameBox.Text
+            Dim imagePath As String = FilePathBox.Text
 
             ' The placeholder text counts as empty.
-            If par = "" Or par = "Partition Name" Then
+            If partition = "" Or partition = "Partition Name" Then
                 MsgBox("No partition writed")
                 Main.Startloop()
                 Return
@@ -136,20 +136,20 @@ Public Class AdvancedOptions
             ' The partition name is put into the command line without quotes, so only letters,
             ' digits, underscore and hyphen are allowed; a space or "&" would split the argument
             ' or start another command.
-            If Not System.Text.RegularExpressions.Regex.IsMatch(par, "^[A-Za-z0-9_-]+$") Then
+            If Not System.Text.RegularExpressions.Regex.IsMatch(partition, "^[A-Za-z0-9_-]+$") Then
                 MsgBox("Invalid partition name")
                 Main.Startloop()
                 Return
             End If
 
-            If pathf = "" Or pathf = "File Path" Then
+            If imagePath = "" Or imagePath = "File Path" Then
                 MsgBox("No file selected")
                 Main.Startloop()
                 Return
             End If
 
 
-            If System.IO.File.Exists(pathf) = False Then
+            If System.IO.File.Exists(imagePath) = False Then
                 MsgBox("The selected file doesn't exist")
                 Main.Startloop()
                 Return
@@ -157,7 +157,7 @@ Public Class AdvancedOptions
 
             ' "/c" closes the window when fastboot exits. Shell does not wait, so the loop
             ' restarts while flashing is still running.
-            Shell("cmd.exe /cfastboot -s " + check + " flash " + par + " " + vir + pathf + vir, AppWinStyle.NormalFocus)
+            Shell("cmd.exe /cfastboot -s " + serial + " flash " + partition + " " + quote + imagePath + quote, AppWinStyle.NormalFocus)
 
             Main.Startloop()
             Return
@@ -166,16 +166,16 @@ Public Class AdvancedOptions
 
     Private Sub FlashSideloadB_Click(sender As Object, e As EventArgs) Handles FlashSideloadB.Click
 
-        Dim check As String = Main.ReadDeviceInfo(1)
-        If check = "nodevice" Then
+        Dim serial As String = Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
             Return
-        ElseIf check = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
             Return
-        ElseIf check = "Error" Then
+        ElseIf serial = "Error" Then
             MsgBox("Error")
             Main.Startloop()
             Return
@@ -184,8 +184,8 @@ Public Class AdvancedOptions
             Dim state As String = Main.ReadDeviceInfo(2)
 
             If state = "adb offline" Or state = "adb unauthorized" Then
-                Dim adst As New AdbState
-                state = adst.Check(check)
+                Dim stateCheck As New AdbState
+                state = stateCheck.Check(serial)
             End If
 
             ' Sideload is allowed only when the device is already in sideload mode.
@@ -200,15 +200,15 @@ Public Class AdvancedOptions
                 Return
             End If
 
-            Dim pathz As String = ZipPathBox.Text
+            Dim zipPath As String = ZipPathBox.Text
 
-            If pathz = "" Or pathz = ".Zip File" Then
+            If zipPath = "" Or zipPath = ".Zip File" Then
                 MsgBox("No file selected")
                 Main.Startloop()
                 Return
             End If
 
-            If System.IO.File.Exists(pathz) = False Then
+            If System.IO.File.Exists(zipPath) = False Then
                 MsgBox("The selected file doesn't exist")
                 Main.Startloop()
                 Return
@@ -216,7 +216,7 @@ Public Class AdvancedOptions
 
             ' "& pause" keeps the window open after sideload ends, so the output can be read
             ' before "/c" closes it.
-            Shell("cmd.exe /cadb -s " & check & " sideload " & vir & pathz & vir & " & pause", AppWinStyle.NormalFocus)
+            Shell("cmd.exe /cadb -s " & serial & " sideload " & quote & zipPath & quote & " & pause", AppWinStyle.NormalFocus)
 
             Main.Startloop()
             Return

@@ -7,17 +7,17 @@ Public Class AdvancedScreenImporter
     Private Sub CheckB_Click(sender As Object, e As EventArgs) Handles CheckB.Click
         ' Every return path below calls Startloop again after this Closeloop.
         My.Forms.Main.Closeloop()
-        Dim state As String
-        state = My.Forms.Main.ReadDeviceInfo(1)
-        If state = "nodevice" Then
+        Dim serial As String
+        serial = My.Forms.Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             My.Forms.Main.Startloop()
             Return
-        ElseIf state = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             My.Forms.Main.Startloop()
             Return
-        ElseIf state = "Error" Or Not IsSafeArgument(state) Then
+        ElseIf serial = "Error" Or Not IsSafeArgument(serial) Then
             MsgBox("Error")
             My.Forms.Main.Startloop()
             Return
@@ -29,7 +29,7 @@ Public Class AdvancedScreenImporter
             'there could be problems where the state detection results as offline while the device is online and viceversa 
             'so we need to check it again
             Dim check = New AdbState
-            adbstate = check.Check(state)
+            adbstate = check.Check(serial)
         End If
         If adbstate = "adb device" Or adbstate = "adb recovery" Then
         Else
@@ -44,13 +44,13 @@ Public Class AdvancedScreenImporter
             End If
         End If
 
-        Dim scinfo As String = ""
-        Dim scrnc As Integer = 0
+        Dim name As String = ""
+        Dim count As Integer = 0
         ScreenList.Items.Clear()
         ' The ls command is quoted so the glob expands on the device, and its output goes to
         ' "screencheck" in the working directory. Shell waits for the command to finish, so the
         ' file is complete before it is read.
-        Shell("cmd.exe /c" + "adb -s " + state + " shell " + """" + "ls -d /sdcard/Screenshots_tool/*.png" + """" + " > " + "screencheck", AppWinStyle.Hide, True)
+        Shell("cmd.exe /c" + "adb -s " + serial + " shell " + """" + "ls -d /sdcard/Screenshots_tool/*.png" + """" + " > " + "screencheck", AppWinStyle.Hide, True)
         Dim lines() As String = System.IO.File.ReadAllLines("screencheck")
         Dim i As Integer
         For i = 0 To lines.Length - 1
@@ -59,15 +59,15 @@ Public Class AdvancedScreenImporter
             End If
             ' Only the bare file name is kept. The pull and rm commands add the folder prefix
             ' again.
-            scinfo = lines(i).Replace("/sdcard/Screenshots_tool/", "")
+            name = lines(i).Replace("/sdcard/Screenshots_tool/", "")
             ' Column 0 is the 17-pixel checkbox column and holds an empty text. The file name goes
             ' in SubItems(1), which ImportB_Click reads back.
             ScreenList.Items.Add("")
-            ' scrnc counts the items actually added, because blank lines are skipped and i would
+            ' count is the number of items actually added, because blank lines are skipped and i would
             ' drift. For example, if lines = {"a.png", "", "b.png"}, the items get indexes 0 and
             ' 1.
-            ScreenList.Items(scrnc).SubItems.Add(scinfo)
-            scrnc = scrnc + 1
+            ScreenList.Items(count).SubItems.Add(name)
+            count = count + 1
         Next
         If My.Computer.FileSystem.FileExists("screencheck") Then
             Try
@@ -96,17 +96,17 @@ Public Class AdvancedScreenImporter
             My.Forms.Main.Startloop()
             Return
         End If
-        Dim state As String
-        state = My.Forms.Main.ReadDeviceInfo(1)
-        If state = "nodevice" Then
+        Dim serial As String
+        serial = My.Forms.Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             My.Forms.Main.Startloop()
             Return
-        ElseIf state = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             My.Forms.Main.Startloop()
             Return
-        ElseIf state = "Error" Or Not IsSafeArgument(state) Then
+        ElseIf serial = "Error" Or Not IsSafeArgument(serial) Then
             MsgBox("Error")
             My.Forms.Main.Startloop()
             Return
@@ -118,7 +118,7 @@ Public Class AdvancedScreenImporter
             'there could be problems where the state detection results as offline while the device is online and viceversa 
             'so we need to check it again
             Dim check = New AdbState
-            adbstate = check.Check(state)
+            adbstate = check.Check(serial)
         End If
         If adbstate = "adb device" Or adbstate = "adb recovery" Then
         Else
@@ -134,7 +134,7 @@ Public Class AdvancedScreenImporter
         End If
 
         Dim fc As String
-        fc = CheckScreenFolder(state)
+        fc = CheckScreenFolder(serial)
         If fc = "ok" Then
 
         Else
@@ -143,29 +143,29 @@ Public Class AdvancedScreenImporter
             Return
         End If
 
-        Dim scrn As String = ""
-        Dim scrnc As Integer = 0
+        Dim screenshot As String = ""
+        Dim count As Integer = 0
         Dim amount As Integer
         amount = ScreenList.Items.Count
         For i = 0 To amount - 1
             If (ScreenList.Items(i).Checked) Then
-                scrnc = scrnc + 1
-                scrn = ScreenList.Items(i).SubItems(1).Text
-                ' A rejected name is still counted in scrnc, so "No Screenshots selected" appears
+                count = count + 1
+                screenshot = ScreenList.Items(i).SubItems(1).Text
+                ' A rejected name is still counted, so "No Screenshots selected" appears
                 ' only when nothing was checked.
-                If Not IsSafeArgument(scrn) Then
+                If Not IsSafeArgument(screenshot) Then
                     Continue For
                 End If
-                Shell("cmd.exe /c" + "adb -s " + state + " pull " + "/sdcard/Screenshots_tool/" + scrn + " " + """" + dir + If(dir.EndsWith("\"), "\", "") + """", AppWinStyle.Hide, True)
+                Shell("cmd.exe /c" + "adb -s " + serial + " pull " + "/sdcard/Screenshots_tool/" + screenshot + " " + """" + dir + If(dir.EndsWith("\"), "\", "") + """", AppWinStyle.Hide, True)
                 ' Removed from the phone only once its copy is on the PC.
-                If RemoveBox.Checked = True And System.IO.File.Exists(System.IO.Path.Combine(dir, scrn)) Then
-                    Shell("cmd.exe /c" + "adb -s " + state + " shell " + """" + "rm /sdcard/Screenshots_tool/" + scrn + """", AppWinStyle.Hide, True)
+                If RemoveBox.Checked = True And System.IO.File.Exists(System.IO.Path.Combine(dir, screenshot)) Then
+                    Shell("cmd.exe /c" + "adb -s " + serial + " shell " + """" + "rm /sdcard/Screenshots_tool/" + screenshot + """", AppWinStyle.Hide, True)
                 Else
 
                 End If
             End If
         Next
-        If scrnc = 0 Then
+        If count = 0 Then
             MsgBox("No Screenshots selected")
             CheckB.PerformClick()
             My.Forms.Main.Startloop()
@@ -174,7 +174,7 @@ Public Class AdvancedScreenImporter
         If OpenFolderBox.Checked = True Then
             Shell("cmd.exe /c" + "Explorer.exe " + """" + dir + """", AppWinStyle.Hide, True)
         Else
-            MsgBox("Screenshots saved in " + dir + scrn)
+            MsgBox("Screenshots saved in " + dir + screenshot)
         End If
         ' The list is reloaded so that files removed from the device disappear from it.
         CheckB.PerformClick()

@@ -1,10 +1,10 @@
 Imports System.IO
 
 Public Class ApkInstaller
-    Dim vir As String = ControlChars.Quote
+    Dim quote As String = ControlChars.Quote
 
     Private Sub FileManager_Click(sender As Object, e As EventArgs) Handles FileManager.Click
-        Dim coun As Integer = ApkList.Items.Count
+        Dim index As Integer = ApkList.Items.Count
         Dim apk As String
 
         ApkFileDialog.DefaultExt = ".apk"
@@ -16,9 +16,9 @@ Public Class ApkInstaller
             ' The comparison is case-sensitive, so only a lowercase ".apk" is added.
             If Path.GetExtension(apk) = ".apk" Then
                 ApkList.Items.Add("")
-                ApkList.Items.Item(coun).Checked = True
-                ApkList.Items.Item(coun).SubItems.Add(apk)
-                coun = coun + 1
+                ApkList.Items.Item(index).Checked = True
+                ApkList.Items.Item(index).SubItems.Add(apk)
+                index = index + 1
             End If
         Next
 
@@ -27,24 +27,24 @@ Public Class ApkInstaller
 
     Private Sub CleanListB_Click(sender As Object, e As EventArgs) Handles CleanListB.Click
         Dim count As Integer = ApkList.Items.Count
-        Dim tot As Integer = 0
+        Dim checkedCount As Integer = 0
         ' Holds count + 1 slots, so even a fully checked list fits.
-        Dim iC() As Integer = New Integer(count) {}
-        Dim ipp As Integer
+        Dim checkedIndexes() As Integer = New Integer(count) {}
+        Dim index As Integer
 
         For i As Integer = 0 To count - 1 Step 1
-            If ApkList.Items.Item(i).Checked = True Then iC(tot) = i : tot = tot + 1
+            If ApkList.Items.Item(i).Checked = True Then checkedIndexes(checkedCount) = i : checkedCount = checkedCount + 1
         Next
 
         ' Removing from the highest index down keeps the lower stored indexes valid.
-        For ipp = tot - 1 To 0 Step -1
-            If ApkList.Items.Item(iC(ipp)).Checked = True Then ApkList.Items.Item(iC(ipp)).Remove()
+        For index = checkedCount - 1 To 0 Step -1
+            If ApkList.Items.Item(checkedIndexes(index)).Checked = True Then ApkList.Items.Item(checkedIndexes(index)).Remove()
         Next
 
     End Sub
 
     Private Sub ApkList_DragDrop(sender As Object, e As DragEventArgs) Handles ApkList.DragDrop
-        Dim coun As Integer = ApkList.Items.Count
+        Dim index As Integer = ApkList.Items.Count
         Dim apk As String()
 
         apk = CType(e.Data.GetData(DataFormats.FileDrop), String())
@@ -52,9 +52,9 @@ Public Class ApkInstaller
         For Each apkPath As String In apk
             If Path.GetExtension(apkPath) = ".apk" Then
                 ApkList.Items.Add("")
-                ApkList.Items.Item(coun).Checked = True
-                ApkList.Items.Item(coun).SubItems.Add(apkPath)
-                coun = coun + 1
+                ApkList.Items.Item(index).Checked = True
+                ApkList.Items.Item(index).SubItems.Add(apkPath)
+                index = index + 1
             End If
         Next
     End Sub
@@ -69,39 +69,39 @@ Public Class ApkInstaller
 
     Private Sub InstallButton_Click(sender As Object, e As EventArgs) Handles InstallButton.Click
 
-        Dim serient As String
+        Dim serial As String
 
         ' Every exit path below must call Main.Startloop again to undo this.
         Main.Closeloop()
 
-        serient = Main.ReadDeviceInfo(1)
+        serial = Main.ReadDeviceInfo(1)
 
-        If serient = "nodevice" Then
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf serient = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf serient = "Error" Then
+        ElseIf serial = "Error" Then
             MsgBox("Error")
             Main.Startloop()
             Exit Sub
         End If
 
-        Dim estat As String = Main.ReadDeviceInfo(2)
-        Dim checkad As AdbState
+        Dim state As String = Main.ReadDeviceInfo(2)
+        Dim stateCheck As AdbState
 
-        ' Only these two states are rechecked; the result of Check replaces estat.
-        If estat = "adb offline" Or estat = "adb unauthorized" Then
-            checkad = New AdbState
-            estat = checkad.Check(serient)
+        ' Only these two states are rechecked; the result of Check replaces state.
+        If state = "adb offline" Or state = "adb unauthorized" Then
+            stateCheck = New AdbState
+            state = stateCheck.Check(serial)
         End If
 
-        If estat = "adb device" Then
-        ElseIf estat = "offline" Or estat = "unauthorized" Or estat = "sideload" Or estat = "fastboot" Or estat = "adb recovery" Then
-            MsgBox("Seems your device is " + estat + " , in this mode you can't install apks")
+        If state = "adb device" Then
+        ElseIf state = "offline" Or state = "unauthorized" Or state = "sideload" Or state = "fastboot" Or state = "adb recovery" Then
+            MsgBox("Seems your device is " + state + " , in this mode you can't install apks")
             Main.Startloop()
             Exit Sub
         Else
@@ -112,16 +112,16 @@ Public Class ApkInstaller
 
         Dim count As Integer = ApkList.Items.Count()
         Dim total = 0
-        Dim cart As String
+        Dim apkPath As String
         Dim command As String = ""
-        Dim OtherC As String = ""
+        Dim reinstall As String = ""
 
         If (ForceBox.Checked = True) Then
             ' adb's -r reinstalls over an existing app; the trailing space separates it from the
             ' quoted path.
-            OtherC = "-r "
+            reinstall = "-r "
         Else
-            OtherC = ""
+            reinstall = ""
         End If
 
         command = "cmd.exe /cTITLE APK Installer & @echo off"
@@ -130,7 +130,7 @@ Public Class ApkInstaller
             If ApkList.Items.Item(i).Checked = True Then
                 total = total + 1
                 ' SubItems(0) is the empty checkbox column; index 1 holds the path.
-                cart = ApkList.Items.Item(i).SubItems(1).Text
+                apkPath = ApkList.Items.Item(i).SubItems(1).Text
                 Try
                     ' cmd.exe takes at most 8191 characters a line, so a long list runs in several consoles.
                     If command.Length > 7000 Then
@@ -139,7 +139,7 @@ Public Class ApkInstaller
                     End If
                     ' Paths and serial are quoted so spaces survive; "&" runs each install even if
                     ' an earlier one fails.
-                    command = command + " & echo Installing: " + vir + cart + vir + " & adb -s " + vir + serient + vir + " install " + OtherC + vir + cart + vir
+                    command = command + " & echo Installing: " + quote + apkPath + quote + " & adb -s " + quote + serial + quote + " install " + reinstall + quote + apkPath + quote
                 Catch
                     MsgBox("Too apks selected, please choose less apks")
                     Main.Startloop()

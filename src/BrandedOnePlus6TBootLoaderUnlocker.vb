@@ -73,11 +73,11 @@ Public Class BrandedOnePlus6TBootLoaderUnlocker
 
         'ADB
         If type = "adb device" Or type = "adb recovery" Then
-            Dim rebootmx = New FastbootRebooter
-            rebootmx.ValueAssign(device)
-            rebootmx.ShowDialog()
+            Dim rebooter = New FastbootRebooter
+            rebooter.ValueAssign(device)
+            rebooter.ShowDialog()
             ' Only "no" stops here; "yes" or any other value goes on to flash.
-            Select Case rebootmx.Chooser()
+            Select Case rebooter.Chooser()
                 Case "yes"
 
                 Case "no"

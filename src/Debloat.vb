@@ -46,31 +46,31 @@ Public Class Debloat
         End If
         ' Every exit path below calls Main.Startloop to pair with this.
         Main.Closeloop()
-        Dim sNUM As String
-        sNUM = Main.ReadDeviceInfo(1)
-        If sNUM = "nodevice" Then
+        Dim serial As String
+        serial = Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf sNUM = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf sNUM = "Error" Or Not SafeArg.IsMatch(If(sNUM, "")) Then
+        ElseIf serial = "Error" Or Not SafeArg.IsMatch(If(serial, "")) Then
             MsgBox("Error")
             Main.Startloop()
             Exit Sub
         End If
-        Dim Dmode As String
-        Dmode = Main.ReadDeviceInfo(2)
-        If Dmode = "adb offline" Or Dmode = "adb unauthorized" Then
-            Dim Devicestate As AdbState = New AdbState
-            Dmode = Devicestate.Check(sNUM)
+        Dim state As String
+        state = Main.ReadDeviceInfo(2)
+        If state = "adb offline" Or state = "adb unauthorized" Then
+            Dim stateCheck As AdbState = New AdbState
+            state = stateCheck.Check(serial)
         End If
-        If Dmode = "adb device" Then
+        If state = "adb device" Then
             'do nothing 
-        ElseIf Dmode = "offline" Or Dmode = "unauthorized" Or Dmode = "sideload" Or Dmode = "fastboot" Or Dmode = "adb recovery" Then
-            MsgBox("Seems your device is " & Dmode & " , in this mode you can't install apks")
+        ElseIf state = "offline" Or state = "unauthorized" Or state = "sideload" Or state = "fastboot" Or state = "adb recovery" Then
+            MsgBox("Seems your device is " & state & " , in this mode you can't install apks")
             Main.Startloop()
             Exit Sub
         Else
@@ -78,24 +78,24 @@ Public Class Debloat
             Main.Startloop()
             Exit Sub
         End If
-        Dim manager2, list As String
-        manager2 = "cmd.exe /c@echo off"
+        Dim command, list As String
+        command = "cmd.exe /c@echo off"
         ' Waiting for cmd to exit ensures "unins" is fully written before it is read.
-        Shell("cmd.exe /cadb -s " & sNUM & " shell ""pm list packages | grep ''"" > unins", AppWinStyle.Hide, True)
+        Shell("cmd.exe /cadb -s " & serial & " shell ""pm list packages | grep ''"" > unins", AppWinStyle.Hide, True)
         list = IO.File.ReadAllText("unins")
         For i = 1 To Packages.Length - 1
             ' Contains is a substring test, so an entry also passes when it is only part of an
             ' installed name.
             If Packages(i) <> "" And list.Contains(Packages(i)) And SafeArg.IsMatch(Packages(i)) Then
                 ' cmd.exe takes at most 8191 characters a line, so a long list runs in several consoles.
-                If manager2.Length > 7000 Then
-                    Shell(manager2, AppWinStyle.NormalFocus, True)
-                    manager2 = "cmd.exe /c@echo off"
+                If command.Length > 7000 Then
+                    Shell(command, AppWinStyle.NormalFocus, True)
+                    command = "cmd.exe /c@echo off"
                 End If
-                manager2 = manager2 & " & echo " & "Uninstalling " & Packages(i) & "... & adb -s " & sNUM & " shell pm uninstall -k --user 0 " & Packages(i)
+                command = command & " & echo " & "Uninstalling " & Packages(i) & "... & adb -s " & serial & " shell pm uninstall -k --user 0 " & Packages(i)
             End If
         Next
-        Shell(manager2 & " & pause", AppWinStyle.NormalFocus, True)
+        Shell(command & " & pause", AppWinStyle.NormalFocus, True)
         Main.Startloop()
     End Sub
 

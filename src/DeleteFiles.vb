@@ -3,24 +3,24 @@ Public Class DeleteFiles
         If ComboDeleteChoose.SelectedItem = "" Then
             MsgBox("Please Choose an Option")
         ElseIf ComboDeleteChoose.SelectedItem = "Recoverys" Then
-            d("Recoverys/")
+            DeleteModelFolders("Recoverys/")
         ElseIf ComboDeleteChoose.SelectedItem = "Drivers" Then
             DeleteFolder("Drivers/")
         ElseIf ComboDeleteChoose.SelectedItem = "Factory Image" Then
-            d("Factory_images/")
+            DeleteModelFolders("Factory_images/")
         ElseIf ComboDeleteChoose.SelectedItem = "Magisk" Then
             DeleteFolder("Magisk/")
         ElseIf ComboDeleteChoose.SelectedItem = "All" Then
             ' With no DeviceList, each of these two calls shows its own message, and the folder
             ' steps still run.
-            d("Factory_images/")
-            d("Recoverys/")
+            DeleteModelFolders("Factory_images/")
+            DeleteModelFolders("Recoverys/")
             DeleteFolder("Magisk/")
             DeleteFolder("Drivers/")
         End If
     End Sub
 
-    Private Sub d(filetoberemoved As String)
+    Private Sub DeleteModelFolders(filetoberemoved As String)
         If System.IO.File.Exists("DeviceList") Then
             'Existing
         Else
@@ -34,13 +34,13 @@ Public Class DeleteFiles
             Dim loc As Integer
             ' Each DeviceList line must contain "/"; without one loc is -1 and Left throws.
             loc = InStr(Devices(i), "/") - 1
-            Dim fullproduct As String
+            Dim model As String
             ' Example: "Pixel 6 Pro/x" gives "pixel6pro", so "Recoverys/pixel6pro" is cleared.
-            fullproduct = Replace(Strings.Left(Devices(i), loc).ToLower(), " ", "")
-            If My.Computer.FileSystem.DirectoryExists(filetoberemoved & fullproduct) Then
+            model = Replace(Strings.Left(Devices(i), loc).ToLower(), " ", "")
+            If My.Computer.FileSystem.DirectoryExists(filetoberemoved & model) Then
                 ' Recreated empty, so the folder still exists afterwards.
-                My.Computer.FileSystem.DeleteDirectory(filetoberemoved & fullproduct, FileIO.DeleteDirectoryOption.DeleteAllContents)
-                My.Computer.FileSystem.CreateDirectory(filetoberemoved & fullproduct)
+                My.Computer.FileSystem.DeleteDirectory(filetoberemoved & model, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                My.Computer.FileSystem.CreateDirectory(filetoberemoved & model)
             Else
                 'Not existing
             End If
@@ -49,7 +49,7 @@ Public Class DeleteFiles
 
     Private Sub DeleteFolder(filetoberemoved As String)
         If My.Computer.FileSystem.DirectoryExists(filetoberemoved) Then
-            ' Clears the whole folder at once, not per device as d does.
+            ' Clears the whole folder at once, not per device as DeleteModelFolders does.
             My.Computer.FileSystem.DeleteDirectory(filetoberemoved, FileIO.DeleteDirectoryOption.DeleteAllContents)
             My.Computer.FileSystem.CreateDirectory(filetoberemoved)
         Else

@@ -61,10 +61,10 @@ Public Class Downloader
         Label3.Text = "Downloading 0 MB / 0 MB"
     End Sub
 
-    Sub ValueAssign(ByVal a As String, ByVal b As String, ByVal c As String)
-        baselink = a
-        filename = b
-        destpath = c
+    Sub ValueAssign(ByVal link As String, ByVal name As String, ByVal folder As String)
+        baselink = link
+        filename = name
+        destpath = folder
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick

@@ -1,7 +1,7 @@
 Public Class FastbootRebooter
 
-    Public Sub ValueAssign(ByVal orid As String)
-        id = orid
+    Public Sub ValueAssign(ByVal serial As String)
+        id = serial
     End Sub
 	
     Dim id As String = ""

@@ -82,22 +82,22 @@ Public Class GenericFastbootRomFlasher
             Exit Sub
         End If
 
-        Dim Codename As String
+        Dim State As String
         Dim ModelName As String
-        Codename = Main.ReadDeviceInfo(2)
+        State = Main.ReadDeviceInfo(2)
 
         ' Offline or unauthorized adb states are re-read through AdbState using the serial, and
         ' the result goes through the same checks below.
-        If Codename = "adb offline" Or Codename = "adb unauthorized" Then
-            Dim checkst As New AdbState
-            Codename = checkst.Check(Serial)
+        If State = "adb offline" Or State = "adb unauthorized" Then
+            Dim StateCheck As New AdbState
+            State = StateCheck.Check(Serial)
         End If
 
         ModelName = Main.ReadDeviceInfo(3)
 
         ' In adb or recovery mode the user is offered a reboot to the bootloader; only "no" stops,
         ' and any other answer continues to jump.
-        If Codename = "adb device" Or Codename = "adb recovery" Then
+        If State = "adb device" Or State = "adb recovery" Then
 
             ' Models containing AMAZFIT are not offered the reboot dialog and must be put into
             ' bootloader mode by hand.
@@ -108,20 +108,20 @@ Public Class GenericFastbootRomFlasher
                 Main.Startloop()
                 Exit Sub
             End If
-            Dim Reboot As New FastbootRebooter
-            Reboot.ValueAssign(Serial)
-            Reboot.ShowDialog()
+            Dim Rebooter As New FastbootRebooter
+            Rebooter.ValueAssign(Serial)
+            Rebooter.ShowDialog()
 
-            Dim check As String
-            check = Reboot.Chooser
+            Dim Reply As String
+            Reply = Rebooter.Chooser
 
-            If check = "yes" Then
+            If Reply = "yes" Then
                 GoTo jump
             End If
 
-            If check = "no" Then
+            If Reply = "no" Then
 
-                MsgBox("Seems your device is " + Codename + " , in this mode you can't unlock the bootloader")
+                MsgBox("Seems your device is " + State + " , in this mode you can't unlock the bootloader")
                 FlashB.Enabled = True
                 FlashB.Text = "Flash Rom"
                 Main.Startloop()
@@ -131,14 +131,14 @@ Public Class GenericFastbootRomFlasher
             GoTo jump
         End If
 
-        If Codename = "fastboot" Then
+        If State = "fastboot" Then
             GoTo jump
         End If
 
 
-        If Codename = "offline" Or Codename = "unauthorized" Or Codename = "sideload" Then
+        If State = "offline" Or State = "unauthorized" Or State = "sideload" Then
 
-            MsgBox("Seems your device is " + Codename + " , in this mode you can't unlock the bootloader")
+            MsgBox("Seems your device is " + State + " , in this mode you can't unlock the bootloader")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
             Main.Startloop()
@@ -192,25 +192,25 @@ jump:
                 ' Removed first so extraction starts from an empty destination.
                 My.Computer.FileSystem.DeleteDirectory(Destdir + FFwname, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-                Dim Extracti As New ZipExtractor
-                Extracti.AssignValues(FFw, Destdir + FFwname)
-                Extracti.ShowDialog()
+                Dim Extractor As New ZipExtractor
+                Extractor.AssignValues(FFw, Destdir + FFwname)
+                Extractor.ShowDialog()
 
-                Dim Extractc As String
-                Extractc = Extracti.ReturnValues
+                Dim ExtractResult As String
+                ExtractResult = Extractor.ReturnValues
 
                 ' "ok" falls through to the script lookup below.
-                If Extractc = "ok" Then
+                If ExtractResult = "ok" Then
 
 
-                ElseIf Extractc = "error" Then
+                ElseIf ExtractResult = "error" Then
                     MsgBox("Error trying to unzip the rom")
                     FlashB.Enabled = True
                     FlashB.Text = "Flash Rom"
                     Main.Startloop()
                     Exit Sub
 
-                ElseIf Extractc = "basenotexist" Then
+                ElseIf ExtractResult = "basenotexist" Then
                     MsgBox("File zip doesn't exist")
                     FlashB.Enabled = True
                     FlashB.Text = "Flash Rom"
@@ -218,7 +218,7 @@ jump:
                     Exit Sub
 
 
-                ElseIf Extractc = "baseexist" Then
+                ElseIf ExtractResult = "baseexist" Then
                     MsgBox("Destination Folder already exist")
                     FlashB.Enabled = True
                     FlashB.Text = "Flash Rom"
@@ -240,24 +240,24 @@ jump:
 
             End If
         Else
-            Dim Extracti As New ZipExtractor
-            Extracti.AssignValues(FFw, Destdir + FFwname)
-            Extracti.ShowDialog()
+            Dim Extractor As New ZipExtractor
+            Extractor.AssignValues(FFw, Destdir + FFwname)
+            Extractor.ShowDialog()
 
-            Dim Extractc As String
-            Extractc = Extracti.ReturnValues
+            Dim ExtractResult As String
+            ExtractResult = Extractor.ReturnValues
 
-            If Extractc = "ok" Then
+            If ExtractResult = "ok" Then
 
 
-            ElseIf Extractc = "error" Then
+            ElseIf ExtractResult = "error" Then
                 MsgBox("Error trying to unzip the rom")
                 FlashB.Enabled = True
                 FlashB.Text = "Flash Rom"
                 Main.Startloop()
                 Exit Sub
 
-            ElseIf Extractc = "basenotexist" Then
+            ElseIf ExtractResult = "basenotexist" Then
                 MsgBox("File zip doesn't exist")
                 FlashB.Enabled = True
                 FlashB.Text = "Flash Rom"
@@ -265,7 +265,7 @@ jump:
                 Exit Sub
 
 
-            ElseIf Extractc = "baseexist" Then
+            ElseIf ExtractResult = "baseexist" Then
                 MsgBox("Destination Folder already exist")
                 FlashB.Enabled = True
                 FlashB.Text = "Flash Rom"

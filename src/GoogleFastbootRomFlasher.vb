@@ -9,39 +9,39 @@ Public Class GoogleFastbootRomFlasher
         If Devicetype = "" Or Devicetype = "nodevicef" Or Devicetype = "nodevice" Or Devicetype = "Error" Then
             MsgBox("No device connected")
         Else
-            Dim Stringtype As String = ""
+            Dim Anchor As String = ""
             If Devicetype = "Nexus 6P" Then
-                Stringtype = "#angler"
+                Anchor = "#angler"
             ElseIf Devicetype = "Nexus 5X" Then
-                Stringtype = "#bullhead"
+                Anchor = "#bullhead"
             ElseIf Devicetype = "Nexus 6" Then
-                Stringtype = "#shamu"
+                Anchor = "#shamu"
             ElseIf Devicetype = "Nexus 4" Then
-                Stringtype = "#mako"
+                Anchor = "#mako"
             ElseIf Devicetype = "Nexus 5" Then
-                Stringtype = "#hammerhead"
+                Anchor = "#hammerhead"
             ElseIf Devicetype = "Pixel" Then
-                Stringtype = "#sailfish"
+                Anchor = "#sailfish"
             ElseIf Devicetype = "Pixel 2" Then
-                Stringtype = "#walleye"
+                Anchor = "#walleye"
             ElseIf Devicetype = "Pixel XL" Then
-                Stringtype = "#marlin"
+                Anchor = "#marlin"
             ElseIf Devicetype = "Pixel 2XL" Then
-                Stringtype = "#taimen"
+                Anchor = "#taimen"
             ElseIf Devicetype = "Pixel 3" Then
-                Stringtype = "#blueline"
+                Anchor = "#blueline"
             ElseIf Devicetype = "Pixel 3XL" Then
-                Stringtype = "#crosshatch"
+                Anchor = "#crosshatch"
             ElseIf Devicetype = "Pixel 3a" Then
-                Stringtype = "#sargo"
+                Anchor = "#sargo"
             ElseIf Devicetype = "Pixel 3a XL" Then
-                Stringtype = "#bonito"
+                Anchor = "#bonito"
             Else
-                Stringtype = ""
+                Anchor = ""
             End If
             ' An unknown model leaves the anchor empty, which opens the page without jumping to a
             ' model.
-            System.Diagnostics.Process.Start("https://developers.google.com/android/images" & Stringtype)
+            System.Diagnostics.Process.Start("https://developers.google.com/android/images" & Anchor)
         End If
     End Sub
 
@@ -107,21 +107,21 @@ Public Class GoogleFastbootRomFlasher
 
 
         'Read device
-        Dim Devicenum As String = Main.ReadDeviceInfo(1)
+        Dim Serial As String = Main.ReadDeviceInfo(1)
         ' "nodevice" means none is selected, "nodevicef" means none is detected.
-        If Devicenum = "nodevice" Then
+        If Serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
             Main.Startloop()
             Exit Sub
-        ElseIf Devicenum = "nodevicef" Then
+        ElseIf Serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
             Main.Startloop()
             Exit Sub
-        ElseIf Devicenum = "Error" Then
+        ElseIf Serial = "Error" Then
             MsgBox("Error")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
@@ -136,14 +136,14 @@ Public Class GoogleFastbootRomFlasher
         ' the same branches below.
         If Devicemachinestate = "adb offline" Or Devicemachinestate = "adb unauthorized" Then
             Dim AdbStateCheck As New AdbState
-            Devicemachinestate = AdbStateCheck.Check(Devicenum)
+            Devicemachinestate = AdbStateCheck.Check(Serial)
         End If
 
         ' Adb states need a reboot to fastboot. Only "no" aborts; "yes" or any other answer goes
         ' on to flashing.
         If Devicemachinestate = "adb device" Or Devicemachinestate = "adb recovery" Then
             Dim question As New FastbootRebooter
-            question.ValueAssign(Devicenum)
+            question.ValueAssign(Serial)
             question.ShowDialog()
             Dim response As String = question.Chooser
             If response = "yes" Then

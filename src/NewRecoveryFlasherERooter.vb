@@ -147,15 +147,15 @@ Public Class NewRecoveryFlasherERooter
         End If
     End Sub
 
-    Private Function PrintByteArray(ByVal array() As Byte)
-        Dim [String] As String = ""
+    Private Function ToHexString(ByVal array() As Byte)
+        Dim hex As String = ""
         For i = 0 To array.Length - 1
-            [String] += array(i).ToString("X2")
+            hex += array(i).ToString("X2")
         Next
-        Return [String].ToLower
+        Return hex.ToLower
     End Function
 
-    Dim vir As String = ControlChars.Quote
+    Dim quote As String = ControlChars.Quote
     Private Function PathFinder(ByVal device As String) As String
         Return "Recoverys/" & Replace(device.ToLower, " ", "") & "/"
     End Function
@@ -182,18 +182,18 @@ Public Class NewRecoveryFlasherERooter
     End Function
 
     Private Function MagiskNameFinder(ByVal name As String) As String
-        Dim magisks As String = "nothing"
+        Dim magisk As String = "nothing"
         Dim lines As String() = File.ReadAllLines("Recoverys/list")
         For i = 0 To lines.Length - 1
             If lines(i).StartsWith(Replace(name.ToLower & "/", " ", "") & ComboMagisk.Text & "\") Then
-                magisks = Replace(lines(i), Replace(name.ToLower & "/", " ", ""), "")
-                magisks = Replace(magisks, ComboMagisk.Text & "\", "")
+                magisk = Replace(lines(i), Replace(name.ToLower & "/", " ", ""), "")
+                magisk = Replace(magisk, ComboMagisk.Text & "\", "")
             End If
         Next
-        If magisks <> "nothing" AndAlso Not IsPlainFileName(magisks) Then
-            magisks = "nothing"
+        If magisk <> "nothing" AndAlso Not IsPlainFileName(magisk) Then
+            magisk = "nothing"
         End If
-        Return magisks
+        Return magisk
     End Function
 
     Private Sub ComboMagisk_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboMagisk.SelectedIndexChanged
@@ -211,7 +211,7 @@ Public Class NewRecoveryFlasherERooter
     Private Sub FlashButton_Click(sender As Object, e As EventArgs) Handles FlashButton.Click
         Main.Closeloop()
         Dim batchtowork As String = ""
-        Dim batchfordownloadmagisk As String = ""
+        Dim magiskbatch As String = ""
         Dim fullpathfordownloadmagisk As String = ""
         Dim unlock As String = ""
 
@@ -235,7 +235,7 @@ Public Class NewRecoveryFlasherERooter
             End If
         Else
         End If
-        Dim fastbootserial As String = Main.ReadDeviceInfo(1)
+        Dim serial As String = Main.ReadDeviceInfo(1)
         Dim adbstate As String
         'BATCH MAKE START
         '------ MAGISK
@@ -322,13 +322,13 @@ Public Class NewRecoveryFlasherERooter
                     Else
                         Dim md5notver As New MD5notVerified
                         md5notver.ShowDialog()
-                        Dim yue As String = md5notver.ReadResult
-                        If yue = "proceed" Then 'Button Proced
+                        Dim reply As String = md5notver.ReadResult
+                        If reply = "proceed" Then 'Button Proced
                             md5h = "yes"
-                        ElseIf yue = "no" Then 'Button NO
+                        ElseIf reply = "no" Then 'Button NO
                             Main.Startloop()
                             Exit Sub
-                        ElseIf yue = "stop" Then 'Button Stop
+                        ElseIf reply = "stop" Then 'Button Stop
                             If My.Computer.FileSystem.FileExists(filemagiskpath & filenamemagisk) Then
                                 My.Computer.FileSystem.DeleteFile(filemagiskpath & filenamemagisk)
                             End If
@@ -347,18 +347,18 @@ Public Class NewRecoveryFlasherERooter
                     End If
                 End While
             End If
-            Dim rootafterboot1 As String = ""
+            Dim rootafterboot As String = ""
             If OnlyRootCheck.Checked = True Then
-                rootafterboot1 = ""
+                rootafterboot = ""
             Else
                 If RootBox.Checked = True Then
-                    rootafterboot1 = " & adb -s " & fastbootserial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & "
+                    rootafterboot = " & adb -s " & serial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & "
                 End If
             End If
             'push magisk
-            batchfordownloadmagisk = rootafterboot1 & "adb -s " & fastbootserial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & fastbootserial & " push " & vir & fullpathformagisk & vir & " / & echo Flashing Magisk... & adb -s " & fastbootserial & " shell " & vir & "twrp install '/" & filenamemagisk & "'" & vir & " & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & fastbootserial & " reboot recovery"
+            magiskbatch = rootafterboot & "adb -s " & serial & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & serial & " push " & quote & fullpathformagisk & quote & " / & echo Flashing Magisk... & adb -s " & serial & " shell " & quote & "twrp install '/" & filenamemagisk & "'" & quote & " & echo Wait the Magisk.zip is flashed and then reboot & adb -s " & serial & " reboot recovery"
         Else
-            batchfordownloadmagisk = ""
+            magiskbatch = ""
         End If
         '-----------------------------EOF MAGISK
         '-----PUSHER
@@ -462,13 +462,13 @@ Public Class NewRecoveryFlasherERooter
                         Else
                             Dim md5notver As New MD5notVerified
                             md5notver.ShowDialog()
-                            Dim yue As String = md5notver.ReadResult
-                            If yue = "proceed" Then 'Button Proced
+                            Dim reply As String = md5notver.ReadResult
+                            If reply = "proceed" Then 'Button Proced
                                 md5h = "yes"
-                            ElseIf yue = "no" Then 'Button NO
+                            ElseIf reply = "no" Then 'Button NO
                                 Main.Startloop()
                                 Exit Sub
-                            ElseIf yue = "stop" Then 'Button Stop
+                            ElseIf reply = "stop" Then 'Button Stop
                                 If My.Computer.FileSystem.FileExists(filepath & fullnametwrp & ".zip") Then
                                     My.Computer.FileSystem.DeleteFile(filepath & fullnametwrp & ".zip")
                                 End If
@@ -514,33 +514,33 @@ Public Class NewRecoveryFlasherERooter
             End If
             'Nubia Z17 Mini S oem unlocker
             If device = "Nubia Z17 Mini S" Then
-                unlock = "fastboot -s " & fastbootserial & " oem nubia_unlock NUBIA_NX589J & "
+                unlock = "fastboot -s " & serial & " oem nubia_unlock NUBIA_NX589J & "
             Else
                 unlock = ""
             End If
-            If fastbootserial = "nodevice" Then
+            If serial = "nodevice" Then
                 MsgBox("No device selected, please choose a device!!!")
                 Main.Startloop()
                 Exit Sub
-            ElseIf fastbootserial = "nodevicef" Then
+            ElseIf serial = "nodevicef" Then
                 MsgBox("No device detected, please connect a device!!!")
                 Main.Startloop()
                 Exit Sub
-            ElseIf fastbootserial = "Error" Then
+            ElseIf serial = "Error" Then
                 MsgBox("Error")
                 Main.Startloop()
                 Exit Sub
             Else
                 adbstate = Main.ReadDeviceInfo(2)
                 If adbstate = "adb offline" Or adbstate = "adb unauthorized" Then
-                    Dim adbch As New AdbState
-                    adbstate = adbch.Check(fastbootserial)
+                    Dim statecheck As New AdbState
+                    adbstate = statecheck.Check(serial)
                 End If
                 If adbstate = "adb device" Or adbstate = "adb recovery" Then
                     If OnlyRootCheck.Checked Then
                     Else
                         Dim rebootbootloader As New FastbootRebooter
-                        rebootbootloader.ValueAssign(fastbootserial)
+                        rebootbootloader.ValueAssign(serial)
                         rebootbootloader.ShowDialog()
                         Dim reboot As String = rebootbootloader.Chooser
                         If reboot = "yes" Then
@@ -569,18 +569,18 @@ Public Class NewRecoveryFlasherERooter
                 End If
                 'Variables to merge
                 Dim cmdstartpath As String = "cmd.exe /c"
-                Dim dofstartpath As String = "fastboot -s " & fastbootserial & " boot "
+                Dim bootcommand As String = "fastboot -s " & serial & " boot "
                 'REAL MAKER
-                Dim getareadestination As String = ""
+                Dim pushfolder As String = ""
                 Dim deletezip As String = ""
                 'Pathmaker selection
                 If MainMemoryBox.Checked = True Then
-                    getareadestination = "/"
+                    pushfolder = "/"
                 Else
-                    getareadestination = "/sdcard/"
+                    pushfolder = "/sdcard/"
                 End If
                 If DeleteZipBox.Checked = True Then
-                    deletezip = " & adb -s " & fastbootserial & " wait-for-recovery & adb -s " & fastbootserial & " shell " & vir & "rm -f " & Chr(39) & getareadestination & fullnameinstallertoflash & Chr(39) & vir
+                    deletezip = " & adb -s " & serial & " wait-for-recovery & adb -s " & serial & " shell " & quote & "rm -f " & Chr(39) & pushfolder & fullnameinstallertoflash & Chr(39) & quote
                 Else
                     deletezip = ""
                 End If
@@ -589,12 +589,12 @@ Public Class NewRecoveryFlasherERooter
                     batchtowork = cmdstartpath
                 Else
                     If BoxOnlyBootIt.Checked Then
-                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & dofstartpath & vir & fullpath & vir & " & echo Waiting the TWRP boots..."
+                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & bootcommand & quote & fullpath & quote & " & echo Waiting the TWRP boots..."
                     Else
-                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & dofstartpath & vir & fullpath & vir & " & echo Waiting the TWRP boots... & adb -s " & fastbootserial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & adb -s " & fastbootserial & " wait-for-recovery & echo Pushing TWRP .zip file... & adb -s " & fastbootserial & " push " & vir & fullpathinstaller & vir & " " & getareadestination & " & echo Flashing TWRP... at the end of the process your phone will be rebooted in TWRP & adb -s " & fastbootserial & " shell " & vir & "twrp install '" & getareadestination & fullnameinstallertoflash & "'" & vir & deletezip & " & adb -s " & fastbootserial & " reboot recovery"
+                        batchtowork = cmdstartpath & "title Flashing TWRP & @echo off & echo Booting TWRP... & " & bootcommand & quote & fullpath & quote & " & echo Waiting the TWRP boots... & adb -s " & serial & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & adb -s " & serial & " wait-for-recovery & echo Pushing TWRP .zip file... & adb -s " & serial & " push " & quote & fullpathinstaller & quote & " " & pushfolder & " & echo Flashing TWRP... at the end of the process your phone will be rebooted in TWRP & adb -s " & serial & " shell " & quote & "twrp install '" & pushfolder & fullnameinstallertoflash & "'" & quote & deletezip & " & adb -s " & serial & " reboot recovery"
                     End If
                 End If
-                Shell(batchtowork & batchfordownloadmagisk & " & pause", AppWinStyle.NormalFocus, True)
+                Shell(batchtowork & magiskbatch & " & pause", AppWinStyle.NormalFocus, True)
                 Main.Startloop()
             End If
         End If
@@ -608,7 +608,7 @@ Public Class NewRecoveryFlasherERooter
         Dim input As FileStream = File.OpenRead(fullpath)
         input.Position = 0
         HashMD5 = MD5Maker.ComputeHash(input)
-        Dim hash As String = PrintByteArray(HashMD5)
+        Dim hash As String = ToHexString(HashMD5)
         input.Close()
         Try
             Dim reqgetmd5 As HttpWebRequest = WebRequest.Create(baselinkformd5 & recovery & ".md5")
@@ -683,10 +683,10 @@ Public Class NewRecoveryFlasherERooter
         Dim lines As String() = System.IO.File.ReadAllLines("Recoverys/list")
         For i = 0 To lines.Length - 1
             If lines(i).Contains(Replace(item.ToLower & "/", " ", "")) Then
-                Dim int1 As Integer = (InStr(lines(i), "\") - 1)
-                Dim int2 As Integer = (InStr(lines(i), "/"))
-                Dim resultraw As String = Strings.Left(lines(i), int1)
-                Dim answer As String = Strings.Right(resultraw, resultraw.Length - int2)
+                Dim endpos As Integer = (InStr(lines(i), "\") - 1)
+                Dim slashpos As Integer = (InStr(lines(i), "/"))
+                Dim resultraw As String = Strings.Left(lines(i), endpos)
+                Dim answer As String = Strings.Right(resultraw, resultraw.Length - slashpos)
                 If combonumber = 0 Then
                     ComboTWRPs.Items.Add(answer)
                 ElseIf combonumber = 1 Then
@@ -719,15 +719,15 @@ Public Class NewRecoveryFlasherERooter
                 'Here from the net
                 Dim reqversion As HttpWebRequest = WebRequest.Create("http://downloads.example/TWRP/version.txt")
                 Dim responseversion As HttpWebResponse = reqversion.GetResponse()
-                Dim filess As StreamReader = New System.IO.StreamReader(responseversion.GetResponseStream())
-                Dim fi As String = filess.ReadToEnd()
+                Dim reader As StreamReader = New System.IO.StreamReader(responseversion.GetResponseStream())
+                Dim newestversion As String = reader.ReadToEnd()
                 responseversion.Close()
 
                 'From the list
                 Dim lines As String() = System.IO.File.ReadAllLines("Recoverys/list")
 
 
-                If lines(0) = fi Then
+                If lines(0) = newestversion Then
                     answer = "noupdate"
                 Else
                     answer = "update"

@@ -4,16 +4,16 @@ Public Class OnePlus6TBootLoaderChoice
         ' Polling is paused for the whole handler, and every exit path below calls Startloop
         ' again.
         Main.Closeloop()
-        Dim IDD As String = Main.ReadDeviceInfo(1)
-        If IDD = "nodevice" Then
+        Dim serial As String = Main.ReadDeviceInfo(1)
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf IDD = "nodevicef" Then
+        ElseIf serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             Main.Startloop()
             Exit Sub
-        ElseIf IDD = "Error" Then
+        ElseIf serial = "Error" Then
             MsgBox("Error")
             Main.Startloop()
             Exit Sub
@@ -24,19 +24,19 @@ Public Class OnePlus6TBootLoaderChoice
             ' for the branches below.
             If devstate = "adb offline" Or devstate = "adb unauthorized" Then
                 Dim checker As New AdbState
-                devstate = checker.Check(IDD)
+                devstate = checker.Check(serial)
             End If
 
             If devstate = "adb device" Or devstate = "adb recovery" Then
                 Dim fastbootswitcher As New FastbootRebooter
-                fastbootswitcher.ValueAssign(IDD)
+                fastbootswitcher.ValueAssign(serial)
                 fastbootswitcher.ShowDialog()
-                Dim verificatore As String = fastbootswitcher.Chooser
+                Dim reply As String = fastbootswitcher.Chooser
                 ' Only "no" stops here; "yes" or any other Chooser value goes on to the unlock
                 ' command.
-                If verificatore = "yes" Then
+                If reply = "yes" Then
                 Else
-                    If verificatore = "no" Then
+                    If reply = "no" Then
                         MsgBox("Seems your device is " & devstate & " , in this mode you can't unlock the bootloader")
                         Main.Startloop()
                         Exit Sub
@@ -54,9 +54,9 @@ Public Class OnePlus6TBootLoaderChoice
                 Exit Sub
             End If
 
-            ' IDD is pasted into a cmd.exe command line, so any of these cmd metacharacters in it
+            ' The serial is pasted into a cmd.exe command line, so any of these cmd metacharacters in it
             ' aborts before Shell runs.
-            If IDD IsNot Nothing AndAlso IDD.IndexOfAny("&|<>^""%()".ToCharArray()) >= 0 Then
+            If serial IsNot Nothing AndAlso serial.IndexOfAny("&|<>^""%()".ToCharArray()) >= 0 Then
                 MsgBox("Error")
                 Main.Startloop()
                 Exit Sub
@@ -64,7 +64,7 @@ Public Class OnePlus6TBootLoaderChoice
 
             ' Wait is True and the window ends with pause, so polling resumes only after the user
             ' closes the console.
-            Shell("cmd.exe /ctitle Bootloader Unlocker & @echo off & echo Unlocking Bootloader... & fastboot -s " & IDD & " oem unlock & pause", AppWinStyle.NormalFocus, True)
+            Shell("cmd.exe /ctitle Bootloader Unlocker & @echo off & echo Unlocking Bootloader... & fastboot -s " & serial & " oem unlock & pause", AppWinStyle.NormalFocus, True)
             Main.Startloop()
 
         End If

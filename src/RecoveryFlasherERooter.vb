@@ -1,28 +1,28 @@
 Imports System.IO
 
 Public Class RecoveryFlasherERooter
-    Dim vir As String = ControlChars.Quote
+    Dim quote As String = ControlChars.Quote
     Private WithEvents listdownloader As New Net.WebClient
 
     Private Sub RecoveryFlasherERooter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         If File.Exists("Recoverys/list") Then
-            Dim erre As String = ListUpdateChecker()
-            If erre = "noconn" Then
+            Dim result As String = ListUpdateChecker()
+            If result = "noconn" Then
                 MsgBox("Internet Connection Error")
-            ElseIf erre = "noupdate" Then
-            ElseIf erre = "update" Then
-                erre = ListUpdater()
-                If erre = "noconn" Then
+            ElseIf result = "noupdate" Then
+            ElseIf result = "update" Then
+                result = ListUpdater()
+                If result = "noconn" Then
                     MsgBox("Internet Connection Error")
-                ElseIf erre = "downloaded" Then
+                ElseIf result = "downloaded" Then
                 End If
             End If
         Else
-            Dim erre As String = ListUpdater()
-            If erre = "noconn" Then
+            Dim result As String = ListUpdater()
+            If result = "noconn" Then
                 MsgBox("Internet Connection Error")
-            ElseIf erre = "downloaded" Then
+            ElseIf result = "downloaded" Then
             End If
         End If
 
@@ -32,19 +32,19 @@ Public Class RecoveryFlasherERooter
             Exit Sub
         End If
 
-        Dim testdevice As String = Main.ReadDeviceInfo(3)
-        ListCreator(testdevice, 0)
+        Dim model As String = Main.ReadDeviceInfo(3)
+        ListCreator(model, 0)
         ListCreator("magisk", 1)
-        If testdevice = "AMAZFIT Pace" Or testdevice = "AMAZFIT Stratos" Or testdevice = "AMAZFIT Verge" Then
+        If model = "AMAZFIT Pace" Or model = "AMAZFIT Stratos" Or model = "AMAZFIT Verge" Then
             RootBox.Enabled = False
             OnlyRootCheck.Enabled = False
-        ElseIf testdevice = "Xiaomi Mi Mix 3" Or testdevice = "Lenovo Z6 Pro" Or testdevice = "Lenovo K10 Note-Z6 Youth" Then
+        ElseIf model = "Xiaomi Mi Mix 3" Or model = "Lenovo Z6 Pro" Or model = "Lenovo K10 Note-Z6 Youth" Then
             RootBox.Enabled = False
             BoxOnlyBootIt.Enabled = False
             BoxAndBootIt.Enabled = False
-        ElseIf testdevice = "OnePlus 7T" Or testdevice = "OnePlus 7T Pro" Or testdevice = "OnePlus 8" Or testdevice = "OnePlus 8 Pro" Then
+        ElseIf model = "OnePlus 7T" Or model = "OnePlus 7T Pro" Or model = "OnePlus 8" Or model = "OnePlus 8 Pro" Then
             BoxOnlyBootIt.Checked = True
-        ElseIf testdevice = "Generic Device" Then
+        ElseIf model = "Generic Device" Then
             ComboTWRPs.SelectedItem = "MANUAL MODE"
         End If
 
@@ -57,12 +57,12 @@ Public Class RecoveryFlasherERooter
             If list(i).Contains(Replace(item.ToLower + "/", " ", "")) = True Then
                 Dim endpos As Integer = InStr(list(i), "\") - 1
                 Dim slashpos As Integer = InStr(list(i), "/")
-                Dim cb As String = Microsoft.VisualBasic.Left(list(i), endpos)
-                cb = Microsoft.VisualBasic.Right(cb, cb.Length - slashpos)
+                Dim name As String = Microsoft.VisualBasic.Left(list(i), endpos)
+                name = Microsoft.VisualBasic.Right(name, name.Length - slashpos)
                 If combonumber = 0 Then
-                    ComboTWRPs.Items.Add(cb)
+                    ComboTWRPs.Items.Add(name)
                 ElseIf combonumber = 1 Then
-                    ComboMagisk.Items.Add(cb)
+                    ComboMagisk.Items.Add(name)
                 End If
 
             End If
@@ -85,11 +85,11 @@ Public Class RecoveryFlasherERooter
         Dim reply As String = "noconn"
         If My.Computer.Network.IsAvailable = True Then
             Try
-                Dim vquest As Net.HttpWebRequest = Net.HttpWebRequest.Create("https://github.com/obtelor/TOOL_ALL_IN_ONE_files/raw/master/TWRP/version.txt")
-                Dim vRespo As Net.HttpWebResponse = vquest.GetResponse()
-                Dim sr As StreamReader = New StreamReader(vRespo.GetResponseStream())
+                Dim request As Net.HttpWebRequest = Net.HttpWebRequest.Create("https://github.com/obtelor/TOOL_ALL_IN_ONE_files/raw/master/TWRP/version.txt")
+                Dim response As Net.HttpWebResponse = request.GetResponse()
+                Dim sr As StreamReader = New StreamReader(response.GetResponseStream())
                 Dim newestversion As String = sr.ReadToEnd()
-                vRespo.Close()
+                response.Close()
 
                 Dim recoverylist() As String = File.ReadAllLines("Recoverys/list")
                 If recoverylist(0) = newestversion Then
@@ -106,7 +106,7 @@ Public Class RecoveryFlasherERooter
 
     Private Sub OnlyRootCheck_CheckedChanged(sender As Object, e As EventArgs) Handles OnlyRootCheck.CheckedChanged
 
-        Dim det As String = Main.ReadDeviceInfo(3)
+        Dim model As String = Main.ReadDeviceInfo(3)
 
         If OnlyRootCheck.Checked = True Then
             If RootBox.Checked = True Then
@@ -131,7 +131,7 @@ Public Class RecoveryFlasherERooter
         Else
             ComboTWRPs.Enabled = True
             FlashButton.Text = "Flash"
-            If det = "Xiaomi Mi Mix 3" Or det = "Lenovo Z6 Pro" Or det = "Lenovo K10 Note-Z6 Youth" Then
+            If model = "Xiaomi Mi Mix 3" Or model = "Lenovo Z6 Pro" Or model = "Lenovo K10 Note-Z6 Youth" Then
                 RootBox.Enabled = False
                 BoxOnlyBootIt.Enabled = False
             Else
@@ -189,9 +189,9 @@ Public Class RecoveryFlasherERooter
 
     Private Sub BoxOnlyBootIt_CheckedChanged(sender As Object, e As EventArgs) Handles BoxOnlyBootIt.CheckedChanged
 
-        Dim det As String = Main.ReadDeviceInfo(3)
+        Dim model As String = Main.ReadDeviceInfo(3)
 
-        If det = "OnePlus 7T" Or det = "OnePlus 7T Pro" Or det = "OnePlus 8" Or det = "OnePlus 8 Pro" Then
+        If model = "OnePlus 7T" Or model = "OnePlus 7T Pro" Or model = "OnePlus 8" Or model = "OnePlus 8 Pro" Then
             If BoxOnlyBootIt.Checked = False Then
                 BoxOnlyBootIt.Checked = True
             End If
@@ -242,8 +242,8 @@ Public Class RecoveryFlasherERooter
     Private Sub ManualBoxPath_DragDrop(sender As Object, e As DragEventArgs) Handles ManualBoxPath.DragDrop
 
         Dim droppedfiles() As String = e.Data.GetData(DataFormats.FileDrop)
-        For Each provafile In droppedfiles
-            ManualBoxPath.Text = provafile
+        For Each droppedfile In droppedfiles
+            ManualBoxPath.Text = droppedfile
         Next
 
     End Sub
@@ -256,23 +256,23 @@ Public Class RecoveryFlasherERooter
 
     End Sub
 
-    Private Function PrintByteArray(array() As Byte)
-        Dim it As String = ""
+    Private Function ToHexString(array() As Byte)
+        Dim hex As String = ""
         Dim s As Integer
         For s = 0 To array.Length - 1
-            it &= array(s).ToString("X2")
+            hex &= array(s).ToString("X2")
         Next
-        Return it.ToLower
+        Return hex.ToLower
     End Function
 
     Private Sub FlashButton_Click(sender As Object, e As EventArgs) Handles FlashButton.Click
 
         Main.Closeloop()
 
-        Dim FirstCommand As String = ""
-        Dim strng_1 As String = ""
-        Dim rcvr As String = ""
-        Dim OnlyUnlocked As String = ""
+        Dim magiskCommand As String = ""
+        Dim flashCommand As String = ""
+        Dim waitRecovery As String = ""
+        Dim unlock As String = ""
 
         If ComboTWRPs.SelectedItem = "" Then
             If OnlyRootCheck.Checked = True Then
@@ -292,7 +292,7 @@ Public Class RecoveryFlasherERooter
             End If
         End If
 
-        Dim iserial As String = Main.ReadDeviceInfo(1)
+        Dim serial As String = Main.ReadDeviceInfo(1)
 
         If RootBox.Checked = True Or OnlyRootCheck.Checked = True Then
 
@@ -384,18 +384,18 @@ Public Class RecoveryFlasherERooter
             End If
 
             If OnlyRootCheck.Checked = True Then
-                rcvr = ""
+                waitRecovery = ""
             ElseIf RootBox.Checked = True Then
-                rcvr = " & adb -s " & CmdQuote(iserial) & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & "
+                waitRecovery = " & adb -s " & CmdQuote(serial) & " wait-for-recovery & TIMEOUT /T 7 /NOBREAK & "
             End If
 
-            FirstCommand = rcvr & "adb -s " & CmdQuote(iserial) & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & CmdQuote(iserial) & " push " & vir & imagepath & vir & " / & echo Flashing Magisk... & adb -s " & CmdQuote(iserial) & " shell " & vir & "twrp install " & DeviceShellQuote("/" & rootnamefile) & vir & " & echo Wait the Magisk.zip is flashed and then reboot"
+            magiskCommand = waitRecovery & "adb -s " & CmdQuote(serial) & " wait-for-recovery & echo Pushing Magisk.zip file... & adb -s " & CmdQuote(serial) & " push " & quote & imagepath & quote & " / & echo Flashing Magisk... & adb -s " & CmdQuote(serial) & " shell " & quote & "twrp install " & DeviceShellQuote("/" & rootnamefile) & quote & " & echo Wait the Magisk.zip is flashed and then reboot"
         Else
-            FirstCommand = ""
+            magiskCommand = ""
         End If
 
-        Dim deviceis As String = Main.ReadDeviceInfo(3)
-        If deviceis = "" Or deviceis = "nodevicef" Or deviceis = "nodevice" Or deviceis = "Error" Then
+        Dim model As String = Main.ReadDeviceInfo(3)
+        If model = "" Or model = "nodevicef" Or model = "nodevice" Or model = "Error" Then
             MsgBox("No device connected")
             Main.Startloop()
         Else
@@ -421,8 +421,8 @@ Public Class RecoveryFlasherERooter
                 Else
                     Dim twrpdownloader As New Downloader
                     Dim pathdevice As String = "https://github.com/obtelor/TOOL_ALL_IN_ONE_files/raw/master/TWRP/"
-                    Dim pathrecovery_bis As String = PathFinder(deviceis)
-                    deviceimage = TWRPNameFinder(deviceis)
+                    Dim recoveryFolder As String = PathFinder(model)
+                    deviceimage = TWRPNameFinder(model)
 
                     If deviceimage = "nothing" Then
                         MsgBox("Unable to download recovery")
@@ -430,10 +430,10 @@ Public Class RecoveryFlasherERooter
                         Exit Sub
                     End If
 
-                    imagepath = pathrecovery_bis & deviceimage
+                    imagepath = recoveryFolder & deviceimage
 
                     If File.Exists(imagepath) = False Then
-                        twrpdownloader.ValueAssign(pathdevice, deviceimage, pathrecovery_bis)
+                        twrpdownloader.ValueAssign(pathdevice, deviceimage, recoveryFolder)
                         twrpdownloader.ShowDialog()
                         Dim ret As String = twrpdownloader.ReturnValue()
                         If ret = "delete" Then
@@ -470,10 +470,10 @@ Public Class RecoveryFlasherERooter
                                     Main.Startloop()
                                     Exit Sub
                                 ElseIf returnstr = "stop" Then
-                                    If My.Computer.FileSystem.FileExists(pathrecovery_bis & deviceimage) = True Then
-                                        My.Computer.FileSystem.DeleteFile(pathrecovery_bis & deviceimage)
+                                    If My.Computer.FileSystem.FileExists(recoveryFolder & deviceimage) = True Then
+                                        My.Computer.FileSystem.DeleteFile(recoveryFolder & deviceimage)
                                     End If
-                                    twrpdownloader.ValueAssign(pathdevice, deviceimage, pathrecovery_bis)
+                                    twrpdownloader.ValueAssign(pathdevice, deviceimage, recoveryFolder)
                                     twrpdownloader.ShowDialog()
                                     If File.Exists(imagepath) = True Then
                                     Else
@@ -488,26 +488,26 @@ Public Class RecoveryFlasherERooter
                 End If
             End If
 
-            If deviceis = "Nubia Z17 Mini S" Then
-                OnlyUnlocked = "fastboot -s " & CmdQuote(iserial) & " oem nubia_unlock NUBIA_NX589J & "
+            If model = "Nubia Z17 Mini S" Then
+                unlock = "fastboot -s " & CmdQuote(serial) & " oem nubia_unlock NUBIA_NX589J & "
             Else
-                OnlyUnlocked = ""
+                unlock = ""
             End If
 
-            If iserial = "nodevice" Then
+            If serial = "nodevice" Then
                 MsgBox("No device selected, please choose a device!!!")
                 Main.Startloop()
-            ElseIf iserial = "nodevicef" Then
+            ElseIf serial = "nodevicef" Then
                 MsgBox("No device detected, please connect a device!!!")
                 Main.Startloop()
-            ElseIf iserial = "Error" Then
+            ElseIf serial = "Error" Then
                 MsgBox("Error")
                 Main.Startloop()
             Else
                 Dim TypeOfConnection As String = Main.ReadDeviceInfo(2)
                 If TypeOfConnection = "adb offline" Or TypeOfConnection = "adb unauthorized" Then
-                    Dim AdbState As New AdbState
-                    TypeOfConnection = AdbState.Check(iserial)
+                    Dim stateCheck As New AdbState
+                    TypeOfConnection = stateCheck.Check(serial)
                 End If
                 If TypeOfConnection = "adb device" Then
                     If OnlyRootCheck.Checked = True Then
@@ -515,18 +515,18 @@ Public Class RecoveryFlasherERooter
                         Main.Startloop()
                         Exit Sub
                     Else
-                        If deviceis.Contains("AMAZFIT") = True Then
+                        If model.Contains("AMAZFIT") = True Then
                             MsgBox("Please reboot your device in bootloader mode and run again this operation")
                             Main.Startloop()
                             Exit Sub
                         End If
-                        Dim reb As New FastbootRebooter
-                        reb.ValueAssign(iserial)
-                        reb.ShowDialog()
-                        Dim retu As String = reb.Chooser()
-                        If retu = "yes" Then
+                        Dim rebooter As New FastbootRebooter
+                        rebooter.ValueAssign(serial)
+                        rebooter.ShowDialog()
+                        Dim reply As String = rebooter.Chooser()
+                        If reply = "yes" Then
 
-                        ElseIf retu = "no" Then
+                        ElseIf reply = "no" Then
                             MsgBox("Seems your device is " & TypeOfConnection & " , in this mode you can't flash a twrp and/or root your phone")
                             Main.Startloop()
                             Exit Sub
@@ -536,18 +536,18 @@ Public Class RecoveryFlasherERooter
                     If OnlyRootCheck.Checked = True Then
 
                     Else
-                        If deviceis.Contains("AMAZFIT") = True Then
+                        If model.Contains("AMAZFIT") = True Then
                             MsgBox("Please reboot your device in bootloader mode and run again this operation")
                             Main.Startloop()
                             Exit Sub
                         End If
-                        Dim reb As New FastbootRebooter
-                        reb.ValueAssign(iserial)
-                        reb.ShowDialog()
-                        Dim retu As String = reb.Chooser()
-                        If retu = "yes" Then
+                        Dim rebooter As New FastbootRebooter
+                        rebooter.ValueAssign(serial)
+                        rebooter.ShowDialog()
+                        Dim reply As String = rebooter.Chooser()
+                        If reply = "yes" Then
 
-                        ElseIf retu = "no" Then
+                        ElseIf reply = "no" Then
                             MsgBox("Seems your device is " & TypeOfConnection & " , in this mode you can't flash a twrp and/or root your phone")
                             Main.Startloop()
                             Exit Sub
@@ -569,24 +569,24 @@ Public Class RecoveryFlasherERooter
                     Exit Sub
                 End If
 
-                Dim command1 As String = "fastboot -s " & CmdQuote(iserial) & " flash recovery "
-                Dim primo_cmd As String = "cmd.exe /c"
-                Dim secondo_cmd As String = "fastboot -s " & CmdQuote(iserial) & " boot "
+                Dim flashRecovery As String = "fastboot -s " & CmdQuote(serial) & " flash recovery "
+                Dim cmdStart As String = "cmd.exe /c"
+                Dim bootCommand As String = "fastboot -s " & CmdQuote(serial) & " boot "
                 If OnlyRootCheck.Checked = True Then
-                    strng_1 = primo_cmd
+                    flashCommand = cmdStart
                 Else
                     If BoxOnlyBootIt.Checked = True Then
-                        strng_1 = primo_cmd & secondo_cmd & vir & imagepath & vir
+                        flashCommand = cmdStart & bootCommand & quote & imagepath & quote
                     Else
                         If BoxAndBootIt.Checked = True Then
-                            strng_1 = primo_cmd & OnlyUnlocked & command1 & vir & imagepath & vir & " & " & secondo_cmd & vir & imagepath & vir
+                            flashCommand = cmdStart & unlock & flashRecovery & quote & imagepath & quote & " & " & bootCommand & quote & imagepath & quote
                         Else
-                            strng_1 = primo_cmd & OnlyUnlocked & command1 & vir & imagepath & vir
+                            flashCommand = cmdStart & unlock & flashRecovery & quote & imagepath & quote
                         End If
                     End If
                 End If
 
-                Shell(strng_1 & FirstCommand & " & pause",
+                Shell(flashCommand & magiskCommand & " & pause",
                           AppWinStyle.NormalFocus, True)
 
                 Main.Startloop()
@@ -596,11 +596,11 @@ Public Class RecoveryFlasherERooter
     End Sub
 
     Private Function CmdQuote(ByVal value As String) As String
-        Return vir & value.Replace(vir, "") & vir
+        Return quote & value.Replace(quote, "") & quote
     End Function
 
     Private Function DeviceShellQuote(ByVal value As String) As String
-        Return "'" & value.Replace(vir, "").Replace("'", "'\''") & "'"
+        Return "'" & value.Replace(quote, "").Replace("'", "'\''") & "'"
     End Function
 
     Private Function PathFinder(ByVal device As String) As String
@@ -654,8 +654,8 @@ Public Class RecoveryFlasherERooter
     Private Sub ManualMagiskBoxPath_DragDrop(sender As Object, e As DragEventArgs) Handles ManualMagiskBoxPath.DragDrop
 
         Dim droppedfiles() As String = e.Data.GetData(DataFormats.FileDrop)
-        For Each provafile In droppedfiles
-            ManualMagiskBoxPath.Text = provafile
+        For Each droppedfile In droppedfiles
+            ManualMagiskBoxPath.Text = droppedfile
         Next
 
     End Sub
@@ -691,14 +691,14 @@ Public Class RecoveryFlasherERooter
         Dim imagestream As FileStream = File.OpenRead(fullpath)
         imagestream.Position = 0
         bytehash = check.ComputeHash(imagestream)
-        Dim hash = PrintByteArray(bytehash)
+        Dim hash = ToHexString(bytehash)
         imagestream.Close()
         Try
-            Dim md5quest As Net.HttpWebRequest = Net.HttpWebRequest.Create(pathmd5 & recovery & ".md5")
-            Dim md5Respo As Net.HttpWebResponse = md5quest.GetResponse()
-            Dim sr As StreamReader = New StreamReader(md5Respo.GetResponseStream())
+            Dim request As Net.HttpWebRequest = Net.HttpWebRequest.Create(pathmd5 & recovery & ".md5")
+            Dim response As Net.HttpWebResponse = request.GetResponse()
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream())
             Dim md5text = sr.ReadToEnd()
-            md5Respo.Close()
+            response.Close()
 
             If md5text.Contains(hash) Then
                 reply = "yes"

@@ -1,19 +1,19 @@
 Public Class RenameForADBFM
-    Dim oldnames As String = ""
-    Dim newnames As String = ""
+    Dim currentName As String = ""
+    Dim chosenName As String = ""
     Private Sub RenameForADBFM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        OldName.Text = oldnames
+        OldName.Text = currentName
     End Sub
 
     ''' <summary>
     ''' Call before showing, since the old name reaches the text box only at Load.
     ''' </summary>
     Public Sub LoadProp(name As String)
-        oldnames = name
+        currentName = name
     End Sub
 
     Function ReturnName() As String
-        Return newnames
+        Return chosenName
     End Function
 
     ''' <summary>
@@ -23,15 +23,15 @@ Public Class RenameForADBFM
     Private Sub RenameB_Click(sender As Object, e As EventArgs) Handles RenameB.Click
         If NewName.Text = "" Then
             MsgBox("Empty Name")
-            newnames = ""
+            chosenName = ""
         ElseIf NewName.Text = ".." Or NewName.Text = "." Then
             MsgBox("Name not allowed")
-            newnames = ""
+            chosenName = ""
         ElseIf NewName.Text.Contains("/") Then
             MsgBox("The name can't contain / char")
-            newnames = ""
+            chosenName = ""
         Else
-            newnames = NewName.Text
+            chosenName = NewName.Text
             Close()
         End If
     End Sub

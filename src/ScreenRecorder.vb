@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 ''' Main.Startloop to undo the Main.Closeloop call made on entry.
 ''' </summary>
 Public Class ScreenRecorder
-    Dim test As New Process
+    Dim recorder As New Process
     Private Sub StartB_Click(sender As Object, e As EventArgs) Handles StartB.Click
         Main.Closeloop()
         Dim VideoName As String = VideoNameBox.Text
@@ -42,8 +42,8 @@ Public Class ScreenRecorder
         ' Offline or unauthorized devices are checked again through AdbState.Check, which may
         ' return a different state.
         If Devicestate = "adb offline" Or Devicestate = "adb unauthorized" Then
-            Dim Cek As New AdbState
-            Devicestate = Cek.Check(Device)
+            Dim stateCheck As New AdbState
+            Devicestate = stateCheck.Check(Device)
         End If
         If Devicestate = "adb device" Then
         ElseIf Devicestate = "offline" Or Devicestate = "unauthorized" Or Devicestate = "sideload" Or Devicestate = "fastboot" Or Devicestate = "adb recovery" Then
@@ -79,13 +79,13 @@ Public Class ScreenRecorder
 
         StartB.Enabled = False
 
-        test.EnableRaisingEvents = False
-        test.StartInfo.FileName = "adb.exe"
-        test.StartInfo.Arguments = "-s " & Device & " shell screenrecord /sdcard/VideoRecorded_tool/" & VideoName & ".mp4"
-        test.StartInfo.UseShellExecute = True
-        test.StartInfo.CreateNoWindow = False
-        test.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        test.Start()
+        recorder.EnableRaisingEvents = False
+        recorder.StartInfo.FileName = "adb.exe"
+        recorder.StartInfo.Arguments = "-s " & Device & " shell screenrecord /sdcard/VideoRecorded_tool/" & VideoName & ".mp4"
+        recorder.StartInfo.UseShellExecute = True
+        recorder.StartInfo.CreateNoWindow = False
+        recorder.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        recorder.Start()
         ' Timer1 ticks every 1000 ms, so the label counts elapsed seconds from 0.
         TimerLabel.Text = "0"
         Timer1.Enabled = True
@@ -96,7 +96,7 @@ Public Class ScreenRecorder
     Private Sub StopB_Click(sender As Object, e As EventArgs) Handles StopB.Click
         StopB.Enabled = False
         ' adb may have ended by itself already (the phone was unplugged).
-        If Not test.HasExited Then test.Kill()
+        If Not recorder.HasExited Then recorder.Kill()
         Timer1.Stop()
         Timer1.Enabled = False
         TimerLabel.Text = "0"

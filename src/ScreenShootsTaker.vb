@@ -27,11 +27,11 @@ Public Class ScreenShootsTaker
         ' Closeloop pauses the main loop; every exit path below must call Main.Startloop or the
         ' loop stays stopped.
         Main.Closeloop()
-        Dim Adb As String
+        Dim State As String
         Dim Device As String
         Dim Sfolder As String
         Dim screen As String
-        Dim ScreenID As String
+        Dim ScreencapCheck As String
 
         ' Returns the device id, or one of the markers "nodevice", "nodevicef" or "Error".
         Device = Main.ReadDeviceInfo(1)
@@ -45,18 +45,18 @@ Public Class ScreenShootsTaker
             MsgBox("Error")
             Main.Startloop()
         Else
-            Adb = Main.ReadDeviceInfo(2)
-            If Adb = "adb offline" Or Adb = "adb unauthorized" Then
-                Dim FixAdb As New AdbState
+            State = Main.ReadDeviceInfo(2)
+            If State = "adb offline" Or State = "adb unauthorized" Then
+                Dim StateCheck As New AdbState
                 ' Check can return states without the "adb " prefix, which is why both forms are
                 ' tested below.
-                Adb = FixAdb.Check(Device)
+                State = StateCheck.Check(Device)
             End If
 
-            If Adb = "adb device" Or Adb = "adb recovery" Then
+            If State = "adb device" Or State = "adb recovery" Then
                 'continua con la funzione
-            ElseIf Adb = "offline" Or Adb = "unauthorized" Or Adb = "sideload" Or Adb = "fastboot" Then
-                MsgBox("Seems your device is " + Adb + " , in this mode you can't install apks")
+            ElseIf State = "offline" Or State = "unauthorized" Or State = "sideload" Or State = "fastboot" Then
+                MsgBox("Seems your device is " + State + " , in this mode you can't install apks")
                 Main.Startloop()
                 Exit Sub
             Else
@@ -65,8 +65,8 @@ Public Class ScreenShootsTaker
                 Exit Sub
             End If
 
-            ScreenID = CheckScreencap(Device)
-            If ScreenID = "ok" Then
+            ScreencapCheck = CheckScreencap(Device)
+            If ScreencapCheck = "ok" Then
             Else
                 MsgBox("Error trying to find screencap binary on your device")
                 Main.Startloop()
@@ -126,31 +126,31 @@ Public Class ScreenShootsTaker
     End Function
 
     Private Function DateFix() As String
-        Dim PrepairedDate As String
+        Dim PreparedDate As String
         ' CStr uses the current culture, so the separators vary; only slashes, spaces and colons
         ' become dashes, giving a name without spaces or path separators.
-        PrepairedDate = CStr(DateTime.Now)
+        PreparedDate = CStr(DateTime.Now)
 
-        PrepairedDate = PrepairedDate.Replace("/", "-")
-        PrepairedDate = PrepairedDate.Replace(" ", "-")
-        PrepairedDate = PrepairedDate.Replace(":", "-")
+        PreparedDate = PreparedDate.Replace("/", "-")
+        PreparedDate = PreparedDate.Replace(" ", "-")
+        PreparedDate = PreparedDate.Replace(":", "-")
 
-        Return PrepairedDate
+        Return PreparedDate
     End Function
 
     Private Function CheckScreencap(ByVal id As String) As String
-        Dim ScreenID As String = "no"
+        Dim ScreencapCheck As String = "no"
         ' This file name must match the two reads below.
         Shell("cmd.exe /cadb -s " + id + " shell which screencap > checksrceencap", vbHide, True)
         If IO.File.Exists("checksrceencap") = False Then
             MessageBox.Show("Error")
             ' A missing output file returns "no", the same as screencap not found.
-            Return ScreenID
+            Return ScreencapCheck
         Else
             Dim sr() As String = IO.File.ReadAllLines("checksrceencap")
             For i = 0 To sr.Length - 1
                 If sr(i).Contains("screencap") Then
-                    ScreenID = "ok"
+                    ScreencapCheck = "ok"
                     Exit For
                 End If
             Next
@@ -159,7 +159,7 @@ Public Class ScreenShootsTaker
             Catch
 
             End Try
-            Return ScreenID
+            Return ScreencapCheck
         End If
     End Function
 
@@ -180,11 +180,11 @@ Public Class ScreenShootsTaker
         End If
 
 
-        Dim Adb As String
+        Dim State As String
         Dim Device As String
         Dim Sfolder As String
         Dim screen As String
-        Dim ScreenID As String
+        Dim ScreencapCheck As String
 
         Device = Main.ReadDeviceInfo(1)
         If Device = "nodevice" Then
@@ -197,16 +197,16 @@ Public Class ScreenShootsTaker
             MsgBox("Error")
             Main.Startloop()
         Else
-            Adb = Main.ReadDeviceInfo(2)
-            If Adb = "adb offline" Or Adb = "adb unauthorized" Then
-                Dim FixAdb As New AdbState
-                Adb = FixAdb.Check(Device)
+            State = Main.ReadDeviceInfo(2)
+            If State = "adb offline" Or State = "adb unauthorized" Then
+                Dim StateCheck As New AdbState
+                State = StateCheck.Check(Device)
             End If
 
-            If Adb = "adb device" Or Adb = "adb recovery" Then
+            If State = "adb device" Or State = "adb recovery" Then
                 'continua con la funzione
-            ElseIf Adb = "offline" Or Adb = "unauthorized" Or Adb = "sideload" Or Adb = "fastboot" Then
-                MsgBox("Seems your device is " + Adb + " , in this mode you can't install apks")
+            ElseIf State = "offline" Or State = "unauthorized" Or State = "sideload" Or State = "fastboot" Then
+                MsgBox("Seems your device is " + State + " , in this mode you can't install apks")
                 Main.Startloop()
                 Exit Sub
             Else
@@ -215,8 +215,8 @@ Public Class ScreenShootsTaker
                 Exit Sub
             End If
 
-            ScreenID = CheckScreencap(Device)
-            If ScreenID = "ok" Then
+            ScreencapCheck = CheckScreencap(Device)
+            If ScreencapCheck = "ok" Then
             Else
                 MsgBox("Error trying to find screencap binary on your device")
                 Main.Startloop()

@@ -52,26 +52,26 @@ Public Class XiaomiFastbootRomFlasher
             Exit Sub
         End If
         '3. check selected device is the same of the one connected
-        Dim diID As String 'id of the device
+        Dim serial As String 'id of the device
         ' ReadDeviceInfo(1) returns either the device id or one of the sentinels "nodevice",
         ' "nodevicef" or "Error". Each sentinel gets its own message.
-        diID = Main.ReadDeviceInfo(1)
+        serial = Main.ReadDeviceInfo(1)
         'check connected device
-        If diID = "nodevice" Then
+        If serial = "nodevice" Then
             MsgBox("No device selected, please choose a device!!!")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
             Main.Startloop()
             Exit Sub
         End If
-        If diID = "nodevicef" Then
+        If serial = "nodevicef" Then
             MsgBox("No device detected, please connect a device!!!")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
             Main.Startloop()
             Exit Sub
         End If
-        If diID = "Error" Then
+        If serial = "Error" Then
             MsgBox("Error")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"
@@ -86,13 +86,13 @@ Public Class XiaomiFastbootRomFlasher
         If devstate = "adb offline" Or devstate = "adb unauthorized" Then
             'try to reactive adb
             Dim check As New AdbState
-            devstate = check.Check(diID)
+            devstate = check.Check(serial)
         End If
         If devstate = "adb device" Or devstate = "adb recovery" Then
             ' In adb or recovery mode the user is asked through FastbootRebooter. Only "no" stops
-            ' here; any other Chooser value goes on to the chip check.
+            ' here; any other Chooser value goes on to the model check.
             Dim ask As New FastbootRebooter
-            ask.ValueAssign(diID)
+            ask.ValueAssign(serial)
             ask.ShowDialog()
             Dim choose As String = ask.Chooser
             If choose = "yes" Then
@@ -123,11 +123,11 @@ Public Class XiaomiFastbootRomFlasher
                 Exit Sub
             End If
         End If
-        '5. check if chip is ok
-        Dim dichip As String
-        ' An empty chip value or any of the sentinels is treated as no device.
-        dichip = Main.ReadDeviceInfo(3)
-        If dichip = "" Or dichip = "nodevicef" Or dichip = "nodevice" Or dichip = "Error" Then
+        '5. check if the model is known
+        Dim model As String
+        ' An empty model or any of the sentinels is treated as no device.
+        model = Main.ReadDeviceInfo(3)
+        If model = "" Or model = "nodevicef" Or model = "nodevice" Or model = "Error" Then
             MsgBox("No device connected")
             FlashB.Enabled = True
             FlashB.Text = "Flash Rom"

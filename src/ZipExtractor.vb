@@ -15,9 +15,9 @@ Public Class ZipExtractor
     ''' <summary>
     ''' Must be called before the form is shown; the timer reads both paths.
     ''' </summary>
-    Public Sub AssignValues(basezipa As String, destzipa As String)
-        basezip = basezipa
-        destzip = destzipa
+    Public Sub AssignValues(zipPath As String, destination As String)
+        basezip = zipPath
+        destzip = destination
     End Sub
 
     Private Sub ZipExtractor_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -50,20 +50,20 @@ Public Class ZipExtractor
             End If
             Using archive As ZipArchive = ZipFile.OpenRead(basezip)
                 For Each entry As ZipArchiveEntry In archive.Entries
-                    Dim entrypathrel As String = Path.GetFullPath(Path.Combine(destroot, entry.FullName))
-                    If Not entrypathrel.StartsWith(destroot, StringComparison.OrdinalIgnoreCase) Then
+                    Dim entrypath As String = Path.GetFullPath(Path.Combine(destroot, entry.FullName))
+                    If Not entrypath.StartsWith(destroot, StringComparison.OrdinalIgnoreCase) Then
                         Throw New IOException("Archive entry is outside the destination folder: " & entry.FullName)
                     End If
 
-                    Dim directoryName As String = Path.GetDirectoryName(entrypathrel)
+                    Dim directoryName As String = Path.GetDirectoryName(entrypath)
                     If Not Directory.Exists(directoryName) Then
                         Directory.CreateDirectory(directoryName)
                     End If
 
-                    Dim filename As String = Path.GetFileName(entrypathrel)
+                    Dim filename As String = Path.GetFileName(entrypath)
                     ' An empty file name marks a directory entry, so only its folder is created.
                     If Not String.IsNullOrEmpty(filename) Then
-                        entry.ExtractToFile(entrypathrel, True)
+                        entry.ExtractToFile(entrypath, True)
                     End If
                 Next
             End Using

@@ -80,8 +80,8 @@ Public Class ZipFlasher
         ' Offline or unauthorized states are checked again once through AdbState, and its answer
         ' replaces the state.
         If adbstate = "adb offline" Or adbstate = "adb unauthorized" Then
-            Dim changeadb As New AdbState
-            adbstate = changeadb.Check(selected)
+            Dim stateCheck As New AdbState
+            adbstate = stateCheck.Check(selected)
         End If
         ' Only "adb recovery" continues to the flash steps; every other state, known or not, stops
         ' here.
